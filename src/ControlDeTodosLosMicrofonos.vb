@@ -1,0 +1,68 @@
+Public Class ControlDeTodosLosMicrofonos
+
+    Public project As Projecto
+    Public c_mic(100) As Control_Microfono
+
+
+    Public Sub inicializar(ByVal p As Projecto)
+        project = p
+
+        Dim backup As Boolean = controles_deshabilitados
+        controles_deshabilitados = True
+        For n = 1 To project.numeroDeMics
+            c_mic(n) = New Control_Microfono()
+            c_mic(n).setMic(project.mic(n))
+            c_mic(n).actualizar()
+        Next
+
+
+        Dim X As Integer
+        Dim Y As Integer
+
+        X = 30
+        Y = 30
+
+        Dim c As Control_Microfono
+
+        ' Always places entries 1 to 10 whatever numeroDeMics is, so those ten must have been
+        ' created above.
+        For n = 1 To 10
+            c = c_mic(n)
+            c.Visible = True
+
+            c.Parent = Me
+            c.Left = 13
+
+            ' Rows start at 30 and step 30, e.g. mic 10 sits at 300, below the 219-pixel height
+            ' and reached through AutoScroll.
+            c.Top = X + (n - 1) * Y
+        Next
+
+
+        controles_deshabilitados = backup
+
+    End Sub
+
+    ''' <summary>
+    ''' Reuses controls built by inicializar, which must run first with at least as many mics.
+    ''' </summary>
+    Public Sub adaptarseAProject(ByVal p As Projecto)
+        project = p
+        For n = 1 To project.numeroDeMics
+            c_mic(n).setMic(project.mic(n))
+            c_mic(n).actualizar()
+        Next
+    End Sub
+
+    Public Sub actualizarControles()
+
+        Dim backup As Boolean = controles_deshabilitados
+        controles_deshabilitados = True
+
+        For n = 1 To project.numeroDeMics
+            c_mic(n).actualizar()
+        Next
+        controles_deshabilitados = backup
+    End Sub
+
+End Class
