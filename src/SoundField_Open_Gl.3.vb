@@ -6,7 +6,6 @@ Partial Public Class SoundField_Open_Gl
     Inherits OpenTK.GLControl
 
 
-    Private cuadriculas()(,) As Integer
 
 
     'MODOS

@@ -6,7 +6,6 @@ Imports System.Drawing
 Partial Public Class SoundField_Open_Gl
     Inherits OpenTK.GLControl
 
-    Private cuadriculas()(,) As Integer
 
     Private Function calcula_spl_en(ByVal p1 As punto3d, ByVal f1 As Double)
         Dim a As Double

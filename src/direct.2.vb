@@ -140,7 +140,7 @@ Partial Public Class direct
 
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Numbers are formatted and parsed on this thread with "." as the decimal separator
         ' whatever the machine's locale; project text written and read below depends on this.
         System.Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.CreateSpecificCulture("en-US")

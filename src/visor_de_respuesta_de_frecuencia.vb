@@ -1,5 +1,3 @@
-Imports OpenTK
-Imports OpenTK.Graphics
 Imports OpenTK.Graphics.OpenGL
 
 ''' <summary>
