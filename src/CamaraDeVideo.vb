@@ -317,7 +317,7 @@ Public Class CamaraDeVideo
     ''' </summary>
     Public Sub zoomInAPunto(p_ As System.Drawing.Point)
         Dim v As OpenTK.Vector2 = New OpenTK.Vector2(p_.X, p_.Y)
-        Dim t As OpenTK.Vector3 = DirectCast(Util.ScreenToWorld(v, 1), OpenTK.Vector3)
+        Dim t As OpenTK.Vector3 = CType(Util.ScreenToWorld(v, 1), OpenTK.Vector3)
         Dim p As New punto3d
         p.x = t.X - ubicacion.x
         p.y = t.Y - ubicacion.y
@@ -346,7 +346,7 @@ Public Class CamaraDeVideo
     Public Sub zoomOutAPunto(p_ As System.Drawing.Point)
 
         Dim v As OpenTK.Vector2 = New OpenTK.Vector2(p_.X, p_.Y)
-        Dim t As OpenTK.Vector3 = DirectCast(Util.ScreenToWorld(v, 1), OpenTK.Vector3)
+        Dim t As OpenTK.Vector3 = CType(Util.ScreenToWorld(v, 1), OpenTK.Vector3)
         Dim p As New punto3d
         p.x = t.X - ubicacion.x
         p.y = t.Y - ubicacion.y

@@ -10,4 +10,11 @@ Public Class Convert
         d_255 = num / 255
     End Function
 
+    Public Shared Function ToDouble(v As Object) As Double
+        Return System.Convert.ToDouble(v)
+    End Function
+    Public Shared Function ToInt32(v As Object) As Integer
+        Return System.Convert.ToInt32(v)
+    End Function
+
 End Class

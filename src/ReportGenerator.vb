@@ -116,7 +116,7 @@ Public Class ReportGenerator
     Private Function addImagenPrincipal(ByVal document As iTextSharp.text.Document)
         If datosReporte.numeroDeImagenPrincipal = 0 Then Return document
         Dim imagen = datosReporte.imagen(datosReporte.numeroDeImagenPrincipal)
-        Dim gif As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(imagen, System.Drawing.Imaging.ImageFormat.Png)
+        Dim gif As iTextSharp.text.Image = imagenParaPdf(imagen, System.Drawing.Imaging.ImageFormat.Png)
         gif.SetAbsolutePosition(100, 350)
         Dim wi = 400
         Dim he As Integer = gif.Height * 400 / gif.Width
@@ -128,7 +128,7 @@ Public Class ReportGenerator
     Private Function addLogoJalmeto(ByVal document As iTextSharp.text.Document)
         Dim temporalBitmap = Bitmap.FromHbitmap(My.Resources.logobmp.GetHbitmap())
 
-        Dim gif As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(temporalBitmap, System.Drawing.Imaging.ImageFormat.Png)
+        Dim gif As iTextSharp.text.Image = imagenParaPdf(temporalBitmap, System.Drawing.Imaging.ImageFormat.Png)
 
         Dim alturaOriginal = temporalBitmap.Height
         Dim alturaFinal As Double = 100.0
@@ -156,7 +156,7 @@ Public Class ReportGenerator
 
 
         Dim temporalBitmap = Bitmap.FromHbitmap(My.Resources.texto2_100.GetHbitmap())
-        Dim imagenExtra As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
+        Dim imagenExtra As iTextSharp.text.Image = imagenParaPdf(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
         imagenExtra.SetAbsolutePosition(100, 600)
         Dim wi = 400
         Dim he As Integer = imagenExtra.Height() * 400 / imagenExtra.Width
@@ -173,7 +173,7 @@ Public Class ReportGenerator
     Private Function addImagenInteligibilidad(ByVal document)
         document.NewPage()
 
-        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
         Dim text As String
         Dim textParagraph As iTextSharp.text.Paragraph
         Dim pa As iTextSharp.text.Paragraph = New iTextSharp.text.Paragraph
@@ -195,7 +195,7 @@ Public Class ReportGenerator
         document.Add(pa)
 
         Dim temporalBitmap = Bitmap.FromHbitmap(My.Resources.ixdezo_imagenInteligibilidad.GetHbitmap())
-        Dim imagenExtra As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
+        Dim imagenExtra As iTextSharp.text.Image = imagenParaPdf(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
         ' The chart is 400 wide from x = 100 to 500, with its lower edge at y = 450. The text
         ' above it has to end before that image's top edge.
         imagenExtra.SetAbsolutePosition(100, 450)
@@ -211,7 +211,7 @@ Public Class ReportGenerator
     Private Function addLogoDirect(ByVal document As iTextSharp.text.Document)
         Dim temporalBitmapOne = Bitmap.FromHbitmap(My.Resources.Ixdezo_logoParaReporte.GetHbitmap())
 
-        Dim gifOne As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(temporalBitmapOne, System.Drawing.Imaging.ImageFormat.Bmp)
+        Dim gifOne As iTextSharp.text.Image = imagenParaPdf(temporalBitmapOne, System.Drawing.Imaging.ImageFormat.Bmp)
 
         Dim alturaOriginalOne = temporalBitmapOne.Height
         Dim alturaFinalOne As Double = 100
@@ -239,7 +239,7 @@ Public Class ReportGenerator
 
 
         Dim temporalBitmap = Bitmap.FromHbitmap(My.Resources.ixdezo_GALRINIA_logoParaReporte.GetHbitmap())
-        Dim gif As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
+        Dim gif As iTextSharp.text.Image = imagenParaPdf(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
 
 
         Dim alturaOriginal = temporalBitmapOne.Height
@@ -271,7 +271,7 @@ Public Class ReportGenerator
         If Not datosReporte.existeLogoContractor Then Return document
 
         Dim temporalBitmap As New Bitmap(datosReporte.logoContractor)
-        Dim gif As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
+        Dim gif As iTextSharp.text.Image = imagenParaPdf(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
 
 
         Dim alturaOriginal = datosReporte.logoContractor.Height
@@ -297,7 +297,7 @@ Public Class ReportGenerator
 
     Private Function addSpecialPowerRatingInfo(ByVal document As iTextSharp.text.Document)
 
-        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 20, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 20, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
         Dim pa As iTextSharp.text.Paragraph = New iTextSharp.text.Paragraph
         pa.Alignment = iTextSharp.text.Element.ALIGN_RIGHT
 
@@ -376,7 +376,7 @@ Public Class ReportGenerator
     Private Function add_SH96HO_SpecialPowerRatingInfo(ByVal document As iTextSharp.text.Document)
 
 
-        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 10, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
+        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 10, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
         Dim tablaSpecialPowerRating As New iTextSharp.text.pdf.PdfPTable(3)
         tablaSpecialPowerRating.AddCell(New iTextSharp.text.Paragraph("SH96 HO", font))
         tablaSpecialPowerRating.AddCell(New iTextSharp.text.Paragraph("LF Section", font))
@@ -394,7 +394,7 @@ Public Class ReportGenerator
     Private Function add_SH62_SpecialPowerRatingInfo(ByVal document As iTextSharp.text.Document)
 
 
-        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 10, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
+        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 10, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
         Dim tablaSpecialPowerRating As New iTextSharp.text.pdf.PdfPTable(3)
         tablaSpecialPowerRating.AddCell(New iTextSharp.text.Paragraph("SH62 HO", font))
         tablaSpecialPowerRating.AddCell(New iTextSharp.text.Paragraph("LF Section", font))
@@ -411,7 +411,7 @@ Public Class ReportGenerator
 
     Private Function addProjectData(ByVal document As iTextSharp.text.Document)
 
-        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 10, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
+        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 10, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
         Dim pa As iTextSharp.text.Paragraph = New iTextSharp.text.Paragraph
 
         Dim tablaProjectData As New iTextSharp.text.pdf.PdfPTable(1)
@@ -433,7 +433,7 @@ Public Class ReportGenerator
 
     Private Function addProjectDataIXDEZO(ByVal document As iTextSharp.text.Document)
 
-        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 10, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
+        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 10, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
         Dim pa As iTextSharp.text.Paragraph = New iTextSharp.text.Paragraph
 
         Dim tablaProjectData As New iTextSharp.text.pdf.PdfPTable(1)
@@ -479,7 +479,7 @@ Public Class ReportGenerator
 
     Private Function addTitulo(ByVal document As iTextSharp.text.Document)
 
-        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 20, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 20, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
         Dim pa As iTextSharp.text.Paragraph = New iTextSharp.text.Paragraph
         pa.Alignment = iTextSharp.text.Element.ALIGN_RIGHT
 
@@ -499,7 +499,7 @@ Public Class ReportGenerator
 
     Private Function addTitulo2(ByVal document As iTextSharp.text.Document)
         document.NewPage()
-        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 20, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 20, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
         Dim pa As iTextSharp.text.Paragraph = New iTextSharp.text.Paragraph
         pa.Alignment = iTextSharp.text.Element.ALIGN_RIGHT
 
@@ -514,7 +514,7 @@ Public Class ReportGenerator
     End Function
 
     Private Function addTextoIxdezo1(ByVal document As iTextSharp.text.Document)
-        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
         Dim paOne As iTextSharp.text.Paragraph = New iTextSharp.text.Paragraph
         paOne.Alignment = iTextSharp.text.Element.ALIGN_LEFT
 
@@ -573,7 +573,7 @@ Public Class ReportGenerator
     End Function
 
     Private Function addTextoIxdezo2(ByVal document As iTextSharp.text.Document)
-        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
         Dim paOne As iTextSharp.text.Paragraph = New iTextSharp.text.Paragraph
         paOne.Alignment = iTextSharp.text.Element.ALIGN_LEFT
 
@@ -611,7 +611,7 @@ Public Class ReportGenerator
 
 
     Private Function addTextoIxdezo3_factores(ByVal document As iTextSharp.text.Document)
-        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
         Dim text As String
         Dim pTextActual As iTextSharp.text.Paragraph
         Dim pa As iTextSharp.text.Paragraph = New iTextSharp.text.Paragraph
@@ -651,7 +651,7 @@ Public Class ReportGenerator
 
 
         Dim temporalBitmap = Bitmap.FromHbitmap(My.Resources.ixdezo_imagenComportamento.GetHbitmap())
-        Dim imagenExtra As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
+        Dim imagenExtra As iTextSharp.text.Image = imagenParaPdf(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
         ' An image 500 wide at x = 50 spans 50 to 550 of the 612 point page width.
         imagenExtra.SetAbsolutePosition(50, 120)
         Dim wi = 500
@@ -667,7 +667,7 @@ Public Class ReportGenerator
     End Function
 
     Private Function addTextoIxdezo4_curvasPonderacao(ByVal document As iTextSharp.text.Document)
-        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
         Dim text As String
         Dim pTextActual As iTextSharp.text.Paragraph
         Dim pa As iTextSharp.text.Paragraph = New iTextSharp.text.Paragraph
@@ -692,7 +692,7 @@ Public Class ReportGenerator
         document.Add(pa)
 
         Dim temporalBitmap = Bitmap.FromHbitmap(My.Resources.ixdezo_ponderacao2.GetHbitmap())
-        Dim imagenExtra As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
+        Dim imagenExtra As iTextSharp.text.Image = imagenParaPdf(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
         imagenExtra.SetAbsolutePosition(100, 500)
         Dim wi = 400
         Dim he As Integer = imagenExtra.Height() * 400 / imagenExtra.Width
@@ -703,7 +703,7 @@ Public Class ReportGenerator
     End Function
 
     Private Function addTextoIxdezo5_aNormaIEC(ByVal document As iTextSharp.text.Document)
-        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
         Dim text As String
         Dim pTextActual As iTextSharp.text.Paragraph
         Dim pa As iTextSharp.text.Paragraph = New iTextSharp.text.Paragraph
@@ -734,7 +734,7 @@ Public Class ReportGenerator
 
         document.Add(pa)
         Dim temporalBitmap = Bitmap.FromHbitmap(My.Resources.ixdezo_tablaPonderacao.GetHbitmap())
-        Dim imagenExtra As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
+        Dim imagenExtra As iTextSharp.text.Image = imagenParaPdf(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
         imagenExtra.SetAbsolutePosition(50, 320)
         Dim wi = 500
         Dim he As Integer = imagenExtra.Height() * 500 / imagenExtra.Width
@@ -748,7 +748,7 @@ Public Class ReportGenerator
     Private Function addTitulo_LimiteDeTolerancia(ByVal document As iTextSharp.text.Document)
         ' This title opens a new page, and the two steps after it continue on that page.
         document.NewPage()
-        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 20, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 20, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
         Dim pa As iTextSharp.text.Paragraph = New iTextSharp.text.Paragraph
         pa.Alignment = iTextSharp.text.Element.ALIGN_RIGHT
 
@@ -762,7 +762,7 @@ Public Class ReportGenerator
     End Function
     Private Function addTextoIxdezo6_aSeguirSeraPresentada(ByVal document As iTextSharp.text.Document)
 
-        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
 
         Dim text As String
         Dim pTextActual As iTextSharp.text.Paragraph
@@ -787,7 +787,7 @@ Public Class ReportGenerator
         document.Add(pa)
 
         Dim temporalBitmap = Bitmap.FromHbitmap(My.Resources.ixdezo_tablaRuidoTiempo.GetHbitmap())
-        Dim imagenExtra As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
+        Dim imagenExtra As iTextSharp.text.Image = imagenParaPdf(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
         imagenExtra.SetAbsolutePosition(50, 330)
         Dim wi = 500
         Dim he As Integer = imagenExtra.Height() * 500 / imagenExtra.Width
@@ -800,7 +800,7 @@ Public Class ReportGenerator
 
     Private Function addTextoIxdezo7_datosTecnicosDoProjeto(ByVal document As iTextSharp.text.Document)
 
-        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
 
         Dim text As String
         Dim pTextActual As iTextSharp.text.Paragraph
@@ -853,7 +853,7 @@ Public Class ReportGenerator
 
     Private Function addTextoIxdezo8_OSistemaAquiDescrito(ByVal document As iTextSharp.text.Document)
 
-        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
 
         Dim text As String
         Dim pTextActual As iTextSharp.text.Paragraph
@@ -893,7 +893,7 @@ Public Class ReportGenerator
 
         document.NewPage()
 
-        Dim fontTitulo As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 16, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim fontTitulo As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 16, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
 
         Dim text As String
         Dim pTitulo As iTextSharp.text.Paragraph
@@ -914,7 +914,7 @@ Public Class ReportGenerator
 
         document.Add(pa)
 
-        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
 
 
         Dim paOne As iTextSharp.text.Paragraph = New iTextSharp.text.Paragraph
@@ -953,7 +953,7 @@ Public Class ReportGenerator
     Private Function addTextoIxdezo11_fixacaoDoSistema(ByVal document As iTextSharp.text.Document)
 
         document.NewPage()
-        Dim fontTitulo As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 16, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim fontTitulo As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 16, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
 
         Dim text As String
         Dim pTitulo As iTextSharp.text.Paragraph
@@ -975,7 +975,7 @@ Public Class ReportGenerator
         document.Add(pa)
 
 
-        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
 
 
         Dim paOne As iTextSharp.text.Paragraph = New iTextSharp.text.Paragraph
@@ -992,7 +992,7 @@ Public Class ReportGenerator
 
 
         Dim temporalBitmap = Bitmap.FromHbitmap(My.Resources.fixacaos.GetHbitmap())
-        Dim imagenExtra As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
+        Dim imagenExtra As iTextSharp.text.Image = imagenParaPdf(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
         imagenExtra.SetAbsolutePosition(50, 400)
         Dim wi = 500
         Dim he As Integer = imagenExtra.Height() * 500 / imagenExtra.Width
@@ -1020,7 +1020,7 @@ Public Class ReportGenerator
         document.Add(nl())
         document.Add(nl())
 
-        Dim fontTitulo As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 16, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim fontTitulo As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 16, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
 
         Dim text As String
         Dim pTitulo As iTextSharp.text.Paragraph
@@ -1042,7 +1042,7 @@ Public Class ReportGenerator
         document.Add(pa)
 
 
-        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
 
 
         Dim paOne As iTextSharp.text.Paragraph = New iTextSharp.text.Paragraph
@@ -1063,7 +1063,7 @@ Public Class ReportGenerator
     Private Function addTextoIxdezo10_estrutura(ByVal document As iTextSharp.text.Document)
 
         document.NewPage()
-        Dim fontTitulo As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 16, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim fontTitulo As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 16, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
 
         Dim text As String
         Dim pTitulo As iTextSharp.text.Paragraph
@@ -1085,7 +1085,7 @@ Public Class ReportGenerator
         document.Add(pa)
 
 
-        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
 
 
         Dim paOne As iTextSharp.text.Paragraph = New iTextSharp.text.Paragraph
@@ -1102,7 +1102,7 @@ Public Class ReportGenerator
 
 
         Dim temporalBitmap = Bitmap.FromHbitmap(My.Resources.ixdezo_colocarVigas.GetHbitmap())
-        Dim imagenExtra As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
+        Dim imagenExtra As iTextSharp.text.Image = imagenParaPdf(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
         imagenExtra.SetAbsolutePosition(100, 360)
         Dim wi = 400
         Dim he As Integer = imagenExtra.Height() * 400 / imagenExtra.Width
@@ -1116,7 +1116,7 @@ Public Class ReportGenerator
         Dim pListadoDePartes As iTextSharp.text.Paragraph = New iTextSharp.text.Paragraph
 
 
-        Dim fontTitulo As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 16, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim fontTitulo As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 16, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
         document.NewPage()
 
         Dim pTitulo As iTextSharp.text.Paragraph = New iTextSharp.text.Paragraph("LISTA DE PRODUTOS PARA O SISTEMA", fontTitulo)
@@ -1125,7 +1125,7 @@ Public Class ReportGenerator
         pListadoDePartes.Add(nl())
 
 
-        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 10, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
+        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 10, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
 
 
         Dim tablaListadoSpeakers As New iTextSharp.text.pdf.PdfPTable(4)
@@ -1283,7 +1283,7 @@ Public Class ReportGenerator
         Dim font As iTextSharp.text.Font
 
         Dim pTitulos As iTextSharp.text.Paragraph = New iTextSharp.text.Paragraph
-        font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 16, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 16, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
         document.NewPage()
         Dim pTitulo As iTextSharp.text.Paragraph = New iTextSharp.text.Paragraph("Line arrays", font)
         pTitulo.Alignment = iTextSharp.text.Element.ALIGN_CENTER
@@ -1356,14 +1356,14 @@ Public Class ReportGenerator
         Dim cella As iTextSharp.text.pdf.PdfPCell
         document.NewPage()
         Dim pTitulos As iTextSharp.text.Paragraph = New iTextSharp.text.Paragraph
-        Dim fontTitulos As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 16, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim fontTitulos As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 16, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
         Dim pTitulo As iTextSharp.text.Paragraph = New iTextSharp.text.Paragraph("TABELA DE POSICIONAMENTO", fontTitulos)
         pTitulo.Alignment = iTextSharp.text.Element.ALIGN_CENTER
         pTitulos.Add(pTitulo)
         pTitulos.Add(nl())
         Dim tabla As New iTextSharp.text.pdf.PdfPTable(9)
 
-        Dim fontHeaders As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim fontHeaders As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
 
         Dim headerSpk_nº As String
         Dim headerX As String
@@ -1446,7 +1446,7 @@ Public Class ReportGenerator
 
 
 
-        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 10, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
+        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 10, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
 
         Dim spk_nº As String
         Dim ubicacionX As String
@@ -1521,8 +1521,8 @@ Public Class ReportGenerator
 
     Private Function addImagenes(ByVal document As iTextSharp.text.Document)
 
-        Dim fontTitulos As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 16, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
-        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 10, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
+        Dim fontTitulos As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 16, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim font As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 10, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
 
         Dim pTitulos As iTextSharp.text.Paragraph = New iTextSharp.text.Paragraph
         Dim pTitulo As iTextSharp.text.Paragraph = New iTextSharp.text.Paragraph("SIMULAÇÃO 3D DA COBERTURA DO SISTEMA", fontTitulos)
@@ -1537,7 +1537,7 @@ Public Class ReportGenerator
 
 
         Dim temporalBitmap As New Bitmap(100, 100)
-        Dim gif As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
+        Dim gif As iTextSharp.text.Image = imagenParaPdf(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
 
 
         Dim imagenesTotales = datosReporte.numeroDeImagenes
@@ -1778,4 +1778,14 @@ Public Class ReportGenerator
         datosReporte.borraImagen(numeroDeImagen)
         actualizaImagesForReport()
     End Sub
+    ''' <summary>
+    ''' The served iTextSharp takes images as encoded bytes, so the picture is encoded first.
+    ''' </summary>
+    Private Function imagenParaPdf(imagen As System.Drawing.Image, formato As System.Drawing.Imaging.ImageFormat) As iTextSharp.text.Image
+        Using ms As New System.IO.MemoryStream
+            imagen.Save(ms, formato)
+            Return iTextSharp.text.Image.GetInstance(ms.ToArray())
+        End Using
+    End Function
+
 End Class

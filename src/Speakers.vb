@@ -14,7 +14,7 @@ Imports OpenTK
     Dim numero_propio As Integer = 0
     Public forma As Wireframe
     Dim solo As Boolean
-    Dim mute As Boolean
+    Public mute As Boolean
     Dim inverted_polarity As Boolean
     Dim polarity_value As Double
     Dim mute_value As Double
@@ -23,7 +23,7 @@ Imports OpenTK
     Dim group As Integer
     Dim crossover_on As Boolean
     Dim use_global_crossover As Boolean
-    Dim local_crossover As Cross_over
+    Public local_crossover As Cross_over
     Dim layer As Integer = 1
     Dim reduccion_de_crossover As Double
     Dim selected As Boolean = False

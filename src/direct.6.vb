@@ -258,7 +258,7 @@ Partial Public Class direct
         guardaVARIABLE_proyecto_MAIN()
         ruta_proyecto_guardado = ruta
         proyecto_guardado_boolean = True
-        Text = version & " - " & ruta
+        Text = Config.version & " - " & ruta
         project.revisionDeSolos()
         resetBarrasSpl()
         variacion_en_sistema()
