@@ -61,6 +61,18 @@ Partial Public Class direct
         End If
     End Sub
     ''' <summary>
+    ''' Direct_005 sits between Direct_004 and Direct_006 and is read with the Direct_006 layout.
+    ''' </summary>
+    Public Sub abre_archivo_proyecto_Direct_005(ByVal lector As System.IO.StreamReader, ByVal ruta As String)
+        abre_archivo_proyecto_Direct_006(lector, ruta)
+    End Sub
+    ''' <summary>
+    ''' DirectFM_001 is the Direct_007 layout; DirectFM_002 added the line arrays after it.
+    ''' </summary>
+    Public Sub abre_archivo_proyecto_DirectFM_001(ByVal lector As System.IO.StreamReader, ByVal ruta As String)
+        abre_archivo_proyecto_Direct_007(lector, ruta)
+    End Sub
+    ''' <summary>
     ''' Reads a "DDT Save 2.3" file in a fixed line order into the current project. It loads 20
     ''' speakers, 20 subwoofers, 10 mics, 20 planes, the global crossover and one floor-plan
     ''' drawing. It then refreshes the controls and closes the reader.
