@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class Corrector
+Partial Class Rectificador_de_sistema
     Inherits System.Windows.Forms.Form
 
     'Form reemplaza a Dispose para limpiar la lista de componentes.
@@ -738,7 +738,7 @@ Partial Class Corrector
         Me.Button1.Text = "Refresh"
         Me.Button1.UseVisualStyleBackColor = True
         '
-        'Corrector
+        'Rectificador_de_sistema
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -808,7 +808,7 @@ Partial Class Corrector
         Me.Controls.Add(Me.NumericUpDown3)
         Me.Controls.Add(Me.NumericUpDown2)
         Me.Controls.Add(Me.NumericUpDown1)
-        Me.Name = "Corrector"
+        Me.Name = "Rectificador_de_sistema"
         Me.ShowIcon = False
         Me.Text = "ModificadorRespuesta"
         CType(Me.NumericUpDown1, System.ComponentModel.ISupportInitialize).EndInit()

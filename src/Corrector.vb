@@ -1,4 +1,4 @@
-Public Class Corrector
+Public Class Rectificador_de_sistema
 
 
     Public model As Model
@@ -54,6 +54,22 @@ Public Class Corrector
             ' ArgumentOutOfRangeException.
             n(i).Value = model.reduccion_frecuencia(i)
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Called after the form is shown (typed "corrector" in the 3D view's view list): runs the
+    ''' Load code again, so the current project and the model of speaker 1 are read, then shows the
+    ''' model's per-band values.
+    ''' </summary>
+    Public Sub inicializar()
+        Corrector_Load(Me, EventArgs.Empty)
+        ' The designer keeps the default 0 to 100 range, and the stored values can be negative or
+        ' above 100 (some models hold values near 100 dB), so the range is opened first.
+        For i As Integer = 1 To 30
+            n(i).Minimum = -1000
+            n(i).Maximum = 1000
+        Next
+        actualizarControles()
     End Sub
 
 End Class

@@ -39,10 +39,10 @@ Partial Public Class Models
                 .reduccion_frecuencia(l) = .patron(l, 0, 0) - ref
             Next
             ' The 20 band is replaced by the 25 band less 6, whatever was computed above.
-            .reduccion_frecuencia(numero_de_frecuencia_iso(20)) = .reduccion_frecuencia(numero_de_frecuencia_iso(25)) - 6
+            .reduccion_frecuencia(get_numero_de_frecuencia_iso(20)) = .reduccion_frecuencia(get_numero_de_frecuencia_iso(25)) - 6
             ' Bands from 200 up are overwritten with a drop of 12 per band, each taken from the
             ' one below, so the loop must run upward: -3 just below 200 gives -15, then -27.
-            For l = numero_de_frecuencia_iso(200) To 31
+            For l = get_numero_de_frecuencia_iso(200) To 31
                 .reduccion_frecuencia(l) = .reduccion_frecuencia(l - 1) - 12
             Next
             'normaliza a cada frecuencia a 0º

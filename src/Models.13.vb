@@ -72,12 +72,12 @@ Partial Public Class Models
             ' that the peak subtraction never shifted. Index 10 is overwritten here, which drops
             ' its normalised value.
             .reduccion_frecuencia(10) = 0.0
-            ' Each call writes into whatever slot numero_de_frecuencia_iso returns for that
+            ' Each call writes into whatever slot get_numero_de_frecuencia_iso returns for that
             ' frequency. Because this happens after normalisation, the three values are used as
             ' given.
-            .reduccion_frecuencia(Constantes.numero_de_frecuencia_iso(5000.0)) = -2.0
-            .reduccion_frecuencia(Constantes.numero_de_frecuencia_iso(6300.0)) = -2.0
-            .reduccion_frecuencia(Constantes.numero_de_frecuencia_iso(8000.0)) = -3.0
+            .reduccion_frecuencia(Constantes.get_numero_de_frecuencia_iso(5000.0)) = -2.0
+            .reduccion_frecuencia(Constantes.get_numero_de_frecuencia_iso(6300.0)) = -2.0
+            .reduccion_frecuencia(Constantes.get_numero_de_frecuencia_iso(8000.0)) = -3.0
         End With
         Dim sr_dir As New StringReader(My.Resources.sbh20lf)
         ' The slot index tells the loader which model receives the directivity data.

@@ -40,7 +40,7 @@ Partial Public Class Models
             t.Close()
             ' Runs after the resource load and uses -=, so the 20 is taken off whatever value the
             ' band at 200 already holds rather than replacing it.
-            .reduccion_frecuencia.Item(CInt(get_numero_de_frecuencia_iso(200))) -= 20
+            .reduccion_frecuencia(CInt(get_numero_de_frecuencia_iso(200))) -= 20
         End With
         ' Cabinet before the final transform spans x 0 to 0.762, y 0 to 3.048 and z 0 to 1.524.
         ' The x = 0 side has a recess 0.5603875 deep in x, bounded by two arcs that meet at y =

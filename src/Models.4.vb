@@ -7,7 +7,7 @@ Partial Public Class Models
     ''' autoCrearFormaLineArray_ancho_alto_profundidad_altoTrasero, then centres, turns and scales
     ''' it.
     ''' </summary>
-    Private Shared Sub oneal_opb3800x()
+    Private Shared Sub ixdezo_opb3800x()
         ' Each sub increments the shared counter before writing, so within the sub
         ' speakerModel(numero_de_modelos_speaker) is always the new model. speakerModel must
         ' already have a slot at the new count, or the assignment throws IndexOutOfRangeException.
@@ -208,7 +208,7 @@ Partial Public Class Models
     ''' Adds OLB1202.5 with a hand-built ten-face cabinet, which is mirrored in x and centred along
     ''' z at the end.
     ''' </summary>
-    Private Shared Sub oneal_olb1202()
+    Private Shared Sub ixdezo_olb1202()
         numero_de_modelos_speaker += 1
         speakerModel(numero_de_modelos_speaker) = New Model("OLB1202.5")
         With speakerModel(numero_de_modelos_speaker)
@@ -422,7 +422,7 @@ Partial Public Class Models
     ''' Adds the OLS1118 line-array sub. The box comes from autoCrear with width 0.647, height 0.54,
     ''' depth 0.56 and rear height 0.54, followed by its overhang vertices and centre of gravity.
     ''' </summary>
-    Private Shared Sub oneal_ols1118_subDeLineArray()
+    Private Shared Sub ixdezo_ols1118_subDeLineArray()
         numero_de_modelos_speaker += 1
         speakerModel(numero_de_modelos_speaker) = New Model("OLS1118")
         With speakerModel(numero_de_modelos_speaker)
@@ -457,7 +457,7 @@ Partial Public Class Models
     ''' Adds the OLA2060 line-array cabinet: loaded shape, bumper mesh, seven bumper point lines,
     ''' eight angles, associated sub, maximum array weight and bumper name.
     ''' </summary>
-    Private Shared Sub oneal_ola2060()
+    Private Shared Sub ixdezo_ola2060()
         numero_de_modelos_speaker += 1
         speakerModel(numero_de_modelos_speaker) = New Model("OLA2060")
         With speakerModel(numero_de_modelos_speaker)
@@ -512,7 +512,7 @@ Partial Public Class Models
                 .angulacionLineArray(7) = -12
                 .angulacionLineArray(8) = -14
                 ' This is the same text as the name given to New Model in
-                ' oneal_ols1118_subDeLineArray, and the two strings must stay identical.
+                ' ixdezo_ols1118_subDeLineArray, and the two strings must stay identical.
                 .nombreDeMiSubAsociado_cajaTipoLineArray = "OLS1118"
                 .pesoMaximo_lineArray = 370
                 .setPesoKg(22.4)
@@ -528,7 +528,7 @@ Partial Public Class Models
     ''' Adds OLS4800 with the same box and overhang vertices as OLS1118. Only the centre of gravity
     ''' x, SPL, weight and power differ.
     ''' </summary>
-    Private Shared Sub oneal_ols4800_subDeLineArray()
+    Private Shared Sub ixdezo_ols4800_subDeLineArray()
         numero_de_modelos_speaker += 1
         speakerModel(numero_de_modelos_speaker) = New Model("OLS4800")
         With speakerModel(numero_de_modelos_speaker)
@@ -559,7 +559,7 @@ Partial Public Class Models
     ''' Adds OLS8500, a wider box (0.864) and taller box (0.59) than OLS1118, with matching overhang
     ''' vertices at ±0.295.
     ''' </summary>
-    Private Shared Sub oneal_ols8500_subDeLineArray()
+    Private Shared Sub ixdezo_ols8500_subDeLineArray()
         numero_de_modelos_speaker += 1
         speakerModel(numero_de_modelos_speaker) = New Model("OLS8500")
         With speakerModel(numero_de_modelos_speaker)
@@ -591,7 +591,7 @@ Partial Public Class Models
     ''' Adds OPB404X as a plain autoCrear box. No overhang vertices or centre of gravity are set in
     ''' this sub.
     ''' </summary>
-    Private Shared Sub oneal_opb404x()
+    Private Shared Sub ixdezo_opb404x()
         numero_de_modelos_speaker += 1
         speakerModel(numero_de_modelos_speaker) = New Model("OPB404X")
         With speakerModel(numero_de_modelos_speaker)
@@ -611,7 +611,7 @@ Partial Public Class Models
         End With
     End Sub
 
-    Private Shared Sub oneal_opsb3200x()
+    Private Shared Sub ixdezo_opsb3200x()
         numero_de_modelos_speaker += 1
         speakerModel(numero_de_modelos_speaker) = New Model("OPSB3200X")
         With speakerModel(numero_de_modelos_speaker)
@@ -632,7 +632,7 @@ Partial Public Class Models
         End With
     End Sub
 
-    Private Shared Sub oneal_opsb3504x()
+    Private Shared Sub ixdezo_opsb3504x()
         numero_de_modelos_speaker += 1
         speakerModel(numero_de_modelos_speaker) = New Model("OPSB3504X")
         With speakerModel(numero_de_modelos_speaker)
@@ -653,7 +653,7 @@ Partial Public Class Models
         End With
     End Sub
 
-    Private Shared Sub oneal_opsb3804x()
+    Private Shared Sub ixdezo_opsb3804x()
         numero_de_modelos_speaker += 1
         speakerModel(numero_de_modelos_speaker) = New Model("OPSB3804X")
         With speakerModel(numero_de_modelos_speaker)
@@ -670,6 +670,292 @@ Partial Public Class Models
                 .setPesoKg(52.0)
                 ' 2 × 425 = 850, the same rating as OPSB3504X.
                 .setPowerRating(2 * 425.0)
+            End With
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Adds the OLA2600 line-array cabinet, first in the catalogue and so the box of new line
+    ''' arrays. It is built like OLA2060: the same cabinet, data text, bumper mesh (the resource
+    ''' bumper_ola2060ola2600_v1 serves both), bumper points, angles, sub (OLS1118) and bumper
+    ''' OBL60R.
+    ''' </summary>
+    Private Shared Sub ixdezo_ola2600()
+        numero_de_modelos_speaker += 1
+        speakerModel(numero_de_modelos_speaker) = New Model("OLA2600")
+        With speakerModel(numero_de_modelos_speaker)
+            .setUrlInfo("http://www.oneal.com.br/produtos")
+            With speakerModel(numero_de_modelos_speaker)
+                With .forma
+                    Dim archivo As New System.IO.StringReader(My.Resources.ola2060_vmarzo2)
+                    lee_txt_y_cargalo_a_modelo_caja_numeroVERSION2_SPL(archivo, numero_de_modelos_speaker)
+                    archivo.Close()
+                    speakerModel(numero_de_modelos_speaker).setMaxSpl(98.0)
+                    speakerModel(numero_de_modelos_speaker).setTipoRadiador(Model.TIPO_RADIADOR_LINEARRAY)
+                    speakerModel(numero_de_modelos_speaker).autoCrearFormaLineArray_ancho_alto_profundidad_altoTrasero(0.647, 0.211, 0.377, 0.124)
+                    .verticeSuperiorDeVolado.z = 0.1055
+                    .verticeInferiorDeVolado.z = -0.1055
+                    .verticeSuperiorDeVolado.x = 0
+                    .verticeInferiorDeVolado.x = 0
+                    Dim flbumper As New System.IO.StringReader(My.Resources.bumper_ola2060ola2600_v1)
+                    leeMeshYCargaloAMesh(flbumper, speakerModel(numero_de_modelos_speaker).bumperMesh)
+                    flbumper.Close()
+                End With
+                .puntosBumperMesh.numeroDeLineas = 7
+                .puntosBumperMesh.linea(1).vertice1.x = -0.11
+                .puntosBumperMesh.linea(2).vertice1.x = -0.167
+                .puntosBumperMesh.linea(3).vertice1.x = -0.223
+                .puntosBumperMesh.linea(4).vertice1.x = -0.28
+                .puntosBumperMesh.linea(5).vertice1.x = -0.336
+                .puntosBumperMesh.linea(6).vertice1.x = -0.393
+                .puntosBumperMesh.linea(7).vertice1.x = -0.449
+                For i = 1 To .puntosBumperMesh.numeroDeLineas
+                    .puntosBumperMesh.linea(i).vertice1.z = +0.025
+                    .puntosBumperMesh.linea(i).vertice2.z = +0.2
+                    .puntosBumperMesh.linea(i).vertice2.x = .puntosBumperMesh.linea(i).vertice1.x
+                Next
+                .forma.centroDeGravedad.x = -0.2
+                .numeroDeAngulamientos = 8
+                .angulacionLineArray(1) = +0
+                .angulacionLineArray(2) = -2
+                .angulacionLineArray(3) = -4
+                .angulacionLineArray(4) = -6
+                .angulacionLineArray(5) = -8
+                .angulacionLineArray(6) = -10
+                .angulacionLineArray(7) = -12
+                .angulacionLineArray(8) = -14
+                .nombreDeMiSubAsociado_cajaTipoLineArray = "OLS1118"
+                .pesoMaximo_lineArray = 370
+                .setPesoKg(23.5)
+                .setPowerRating(2 * 250.0)
+            End With
+            speakerModel(numero_de_modelos_speaker).nombreDeBumper = "OBL60R"
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Adds the OLA2800 line-array cabinet, the larger sibling of OLA2600: as wide as the OLS8500
+    ''' sub (0.864) that it takes as associated sub, with its own data text and bumper mesh and the
+    ''' bumper OBL80R.
+    ''' </summary>
+    Private Shared Sub ixdezo_ola2800()
+        numero_de_modelos_speaker += 1
+        speakerModel(numero_de_modelos_speaker) = New Model("OLA2800")
+        With speakerModel(numero_de_modelos_speaker)
+            .setUrlInfo("http://www.oneal.com.br/produtos")
+            With speakerModel(numero_de_modelos_speaker)
+                With .forma
+                    Dim archivo As New System.IO.StringReader(My.Resources.ola2800_v1)
+                    lee_txt_y_cargalo_a_modelo_caja_numeroVERSION2_SPL(archivo, numero_de_modelos_speaker)
+                    archivo.Close()
+                    speakerModel(numero_de_modelos_speaker).setMaxSpl(101.0)
+                    speakerModel(numero_de_modelos_speaker).setTipoRadiador(Model.TIPO_RADIADOR_LINEARRAY)
+                    speakerModel(numero_de_modelos_speaker).autoCrearFormaLineArray_ancho_alto_profundidad_altoTrasero(0.864, 0.26, 0.45, 0.15)
+                    .verticeSuperiorDeVolado.z = 0.13
+                    .verticeInferiorDeVolado.z = -0.13
+                    .verticeSuperiorDeVolado.x = 0
+                    .verticeInferiorDeVolado.x = 0
+                    Dim flbumper As New System.IO.StringReader(My.Resources.bumper_ola2800_v1)
+                    leeMeshYCargaloAMesh(flbumper, speakerModel(numero_de_modelos_speaker).bumperMesh)
+                    flbumper.Close()
+                End With
+                .puntosBumperMesh.numeroDeLineas = 7
+                .puntosBumperMesh.linea(1).vertice1.x = -0.13
+                .puntosBumperMesh.linea(2).vertice1.x = -0.195
+                .puntosBumperMesh.linea(3).vertice1.x = -0.26
+                .puntosBumperMesh.linea(4).vertice1.x = -0.325
+                .puntosBumperMesh.linea(5).vertice1.x = -0.39
+                .puntosBumperMesh.linea(6).vertice1.x = -0.455
+                .puntosBumperMesh.linea(7).vertice1.x = -0.52
+                For i = 1 To .puntosBumperMesh.numeroDeLineas
+                    .puntosBumperMesh.linea(i).vertice1.z = +0.025
+                    .puntosBumperMesh.linea(i).vertice2.z = +0.2
+                    .puntosBumperMesh.linea(i).vertice2.x = .puntosBumperMesh.linea(i).vertice1.x
+                Next
+                .forma.centroDeGravedad.x = -0.24
+                .numeroDeAngulamientos = 8
+                .angulacionLineArray(1) = +0
+                .angulacionLineArray(2) = -2
+                .angulacionLineArray(3) = -4
+                .angulacionLineArray(4) = -6
+                .angulacionLineArray(5) = -8
+                .angulacionLineArray(6) = -10
+                .angulacionLineArray(7) = -12
+                .angulacionLineArray(8) = -14
+                .nombreDeMiSubAsociado_cajaTipoLineArray = "OLS8500"
+                .pesoMaximo_lineArray = 600
+                .setPesoKg(38.0)
+                .setPowerRating(2 * 350.0)
+            End With
+            speakerModel(numero_de_modelos_speaker).nombreDeBumper = "OBL80R"
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Adds the OLB602 column, the short sibling of OLB1202.5: same data text and the same cut
+    ''' below 100 Hz, with a plain autoCrear box 0.1 wide, 0.5 tall and 0.1 deep.
+    ''' </summary>
+    Private Shared Sub ixdezo_olb602()
+        numero_de_modelos_speaker += 1
+        speakerModel(numero_de_modelos_speaker) = New Model("OLB602")
+        With speakerModel(numero_de_modelos_speaker)
+            .setUrlInfo("http://www.oneal.com.br/produtos")
+            With speakerModel(numero_de_modelos_speaker)
+                With .forma
+                    Dim archivo As New System.IO.StringReader(My.Resources.ago_OLB1202_agosto)
+                    lee_txt_y_cargalo_a_modelo_caja_numeroVERSION2_SPL(archivo, numero_de_modelos_speaker)
+                    archivo.Close()
+                    speakerModel(numero_de_modelos_speaker).setMaxSpl(96.0)
+                    speakerModel(numero_de_modelos_speaker).setTipoRadiador(Model.TIPO_RADIADOR_SUBBAJO)
+                    For freq = 1 To 7
+                        speakerModel(numero_de_modelos_speaker).reduccion_frecuencia(freq) = -60.0
+                    Next
+                    speakerModel(numero_de_modelos_speaker).autoCrearFormaLineArray_ancho_alto_profundidad_altoTrasero(0.1, 0.5, 0.1, 0.1)
+                End With
+                .setPesoKg(4.5)
+                .setPowerRating(2 * 150.0)
+            End With
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Adds OPSB3500, a plain autoCrear box like OPSB3504X, whose data text it shares.
+    ''' </summary>
+    Private Shared Sub ixdezo_opsb3500()
+        numero_de_modelos_speaker += 1
+        speakerModel(numero_de_modelos_speaker) = New Model("OPSB3500")
+        With speakerModel(numero_de_modelos_speaker)
+            .setUrlInfo("http://www.oneal.com.br/produtos")
+            With speakerModel(numero_de_modelos_speaker)
+                With .forma
+                    Dim archivo As New System.IO.StringReader(My.Resources.opsb3504x_v10dic)
+                    lee_txt_y_cargalo_a_modelo_caja_numeroVERSION2_SPL(archivo, numero_de_modelos_speaker)
+                    archivo.Close()
+                    speakerModel(numero_de_modelos_speaker).setMaxSpl(106.0)
+                    speakerModel(numero_de_modelos_speaker).setTipoRadiador(Model.TIPO_RADIADOR_SUBBAJO)
+                    speakerModel(numero_de_modelos_speaker).autoCrearFormaLineArray_ancho_alto_profundidad_altoTrasero(0.5, 0.6, 0.6, 0.6)
+                End With
+                .setPesoKg(40.0)
+                .setPowerRating(2 * 400.0)
+            End With
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Adds OPB3600X, the smaller sibling of OPB3800X: same data text and the same cut below 100
+    ''' Hz, with a plain autoCrear box instead of the hand-built cabinet.
+    ''' </summary>
+    Private Shared Sub ixdezo_opb3600x()
+        numero_de_modelos_speaker += 1
+        speakerModel(numero_de_modelos_speaker) = New Model("OPB3600X")
+        With speakerModel(numero_de_modelos_speaker)
+            .setUrlInfo("http://www.oneal.com.br/produtos")
+            With speakerModel(numero_de_modelos_speaker)
+                With .forma
+                    Dim archivo As New System.IO.StringReader(My.Resources.ago_OPB3800_agosto)
+                    lee_txt_y_cargalo_a_modelo_caja_numeroVERSION2_SPL(archivo, numero_de_modelos_speaker)
+                    archivo.Close()
+                    speakerModel(numero_de_modelos_speaker).setMaxSpl(107.0)
+                    speakerModel(numero_de_modelos_speaker).setTipoRadiador(Model.TIPO_RADIADOR_SUBBAJO)
+                    For freq = 1 To 7
+                        speakerModel(numero_de_modelos_speaker).reduccion_frecuencia(freq) = -60.0
+                    Next
+                    speakerModel(numero_de_modelos_speaker).autoCrearFormaLineArray_ancho_alto_profundidad_altoTrasero(0.24, 0.66, 0.45, 0.66)
+                End With
+                .setPesoKg(32.0)
+                .setPowerRating(1000.0)
+            End With
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Adds OPSB7500X, a plain autoCrear box sharing the data text of OPSB3504X.
+    ''' </summary>
+    Private Shared Sub ixdezo_opsb7500x()
+        numero_de_modelos_speaker += 1
+        speakerModel(numero_de_modelos_speaker) = New Model("OPSB7500X")
+        With speakerModel(numero_de_modelos_speaker)
+            .setUrlInfo("http://www.oneal.com.br/produtos")
+            With speakerModel(numero_de_modelos_speaker)
+                With .forma
+                    Dim archivo As New System.IO.StringReader(My.Resources.opsb3504x_v10dic)
+                    lee_txt_y_cargalo_a_modelo_caja_numeroVERSION2_SPL(archivo, numero_de_modelos_speaker)
+                    archivo.Close()
+                    speakerModel(numero_de_modelos_speaker).setMaxSpl(110.0)
+                    speakerModel(numero_de_modelos_speaker).setTipoRadiador(Model.TIPO_RADIADOR_SUBBAJO)
+                    speakerModel(numero_de_modelos_speaker).autoCrearFormaLineArray_ancho_alto_profundidad_altoTrasero(0.55, 0.7, 0.65, 0.7)
+                End With
+                .setPesoKg(55.0)
+                .setPowerRating(2 * 600.0)
+            End With
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Adds OPSB7800X, a plain autoCrear box sharing the data text of OPSB3804X.
+    ''' </summary>
+    Private Shared Sub ixdezo_opsb7800x()
+        numero_de_modelos_speaker += 1
+        speakerModel(numero_de_modelos_speaker) = New Model("OPSB7800X")
+        With speakerModel(numero_de_modelos_speaker)
+            .setUrlInfo("http://www.oneal.com.br/produtos")
+            With speakerModel(numero_de_modelos_speaker)
+                With .forma
+                    Dim archivo As New System.IO.StringReader(My.Resources.opsb3804x_v10dic)
+                    lee_txt_y_cargalo_a_modelo_caja_numeroVERSION2_SPL(archivo, numero_de_modelos_speaker)
+                    archivo.Close()
+                    speakerModel(numero_de_modelos_speaker).setMaxSpl(112.0)
+                    speakerModel(numero_de_modelos_speaker).setTipoRadiador(Model.TIPO_RADIADOR_SUBBAJO)
+                    speakerModel(numero_de_modelos_speaker).autoCrearFormaLineArray_ancho_alto_profundidad_altoTrasero(0.7, 0.8, 0.75, 0.8)
+                End With
+                .setPesoKg(68.0)
+                .setPowerRating(2 * 700.0)
+            End With
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Adds OPSB8500X, a wide plain autoCrear box sharing the data text of OPSB3504X.
+    ''' </summary>
+    Private Shared Sub ixdezo_opsb8500x()
+        numero_de_modelos_speaker += 1
+        speakerModel(numero_de_modelos_speaker) = New Model("OPSB8500X")
+        With speakerModel(numero_de_modelos_speaker)
+            .setUrlInfo("http://www.oneal.com.br/produtos")
+            With speakerModel(numero_de_modelos_speaker)
+                With .forma
+                    Dim archivo As New System.IO.StringReader(My.Resources.opsb3504x_v10dic)
+                    lee_txt_y_cargalo_a_modelo_caja_numeroVERSION2_SPL(archivo, numero_de_modelos_speaker)
+                    archivo.Close()
+                    speakerModel(numero_de_modelos_speaker).setMaxSpl(113.0)
+                    speakerModel(numero_de_modelos_speaker).setTipoRadiador(Model.TIPO_RADIADOR_SUBBAJO)
+                    speakerModel(numero_de_modelos_speaker).autoCrearFormaLineArray_ancho_alto_profundidad_altoTrasero(1.1, 0.55, 0.7, 0.55)
+                End With
+                .setPesoKg(80.0)
+                .setPowerRating(4 * 600.0)
+            End With
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Adds OPSB8800X, a wide plain autoCrear box sharing the data text of OPSB3804X.
+    ''' </summary>
+    Private Shared Sub ixdezo_opsb8800x()
+        numero_de_modelos_speaker += 1
+        speakerModel(numero_de_modelos_speaker) = New Model("OPSB8800X")
+        With speakerModel(numero_de_modelos_speaker)
+            .setUrlInfo("http://www.oneal.com.br/produtos")
+            With speakerModel(numero_de_modelos_speaker)
+                With .forma
+                    Dim archivo As New System.IO.StringReader(My.Resources.opsb3804x_v10dic)
+                    lee_txt_y_cargalo_a_modelo_caja_numeroVERSION2_SPL(archivo, numero_de_modelos_speaker)
+                    archivo.Close()
+                    speakerModel(numero_de_modelos_speaker).setMaxSpl(115.0)
+                    speakerModel(numero_de_modelos_speaker).setTipoRadiador(Model.TIPO_RADIADOR_SUBBAJO)
+                    speakerModel(numero_de_modelos_speaker).autoCrearFormaLineArray_ancho_alto_profundidad_altoTrasero(1.3, 0.6, 0.8, 0.6)
+                End With
+                .setPesoKg(95.0)
+                .setPowerRating(4 * 700.0)
             End With
         End With
     End Sub

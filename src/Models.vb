@@ -167,4 +167,127 @@ Partial Public Class Models
 
     End Sub
 
+    ''' <summary>
+    ''' Looks the name up among the loaded models, speakerModel(1) to
+    ''' speakerModel(numero_de_modelos_speaker), comparing with getName exactly. Returns Nothing for
+    ''' Nothing, "" or a name that is not loaded: line arrays ask for the name of their associated
+    ''' sub, which is "" for most models, and project files may name models of another brand.
+    ''' </summary>
+    Public Shared Function getModelByName(ByVal nombre As String) As Model
+        If nombre Is Nothing OrElse nombre = "" Then
+            Return Nothing
+        End If
+        For i As Integer = 1 To numero_de_modelos_speaker
+            If speakerModel(i) IsNot Nothing AndAlso speakerModel(i).getName = nombre Then
+                Return speakerModel(i)
+            End If
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Model given to new and reset speakers. It is the first loaded model of radiator type
+    ''' SUBBAJO, the only type the speaker rows list, whose marca is empty or equal to Config.marca.
+    ''' Without one it falls back to speakerModel(1), and with an empty catalogue to
+    ''' modeloUtilitario, so it never returns Nothing: speakers use their model in every
+    ''' calculation.
+    ''' </summary>
+    Public Shared Function getDefaultModelBy_Marca() As Model
+        For i As Integer = 1 To numero_de_modelos_speaker
+            If speakerModel(i) IsNot Nothing AndAlso speakerModel(i).getTipoRadiador = Model.TIPO_RADIADOR_SUBBAJO Then
+                If speakerModel(i).marca Is Nothing OrElse speakerModel(i).marca = "" OrElse speakerModel(i).marca = Config.marca Then
+                    Return speakerModel(i)
+                End If
+            End If
+        Next
+        If numero_de_modelos_speaker >= 1 AndAlso speakerModel(1) IsNot Nothing Then
+            Return speakerModel(1)
+        End If
+        Return modeloUtilitario
+    End Function
+
+    ''' <summary>
+    ''' Model for a name stored in an old "DDT Save 2.3" project. It tries the name as written, then
+    ''' the same name compared without case, spaces, "_" and "-" and without a file extension
+    ''' such as ".txt" (so "sh50_2.txt" finds "SH50 2"). A name that matches nothing loaded gives
+    ''' getDefaultModelBy_Marca, never Nothing, because the caller hands the result straight to
+    ''' setModelo.
+    ''' </summary>
+    Public Shared Function getModelByName_OLD_DDT(ByVal nombre As String) As Model
+        If nombre Is Nothing Then
+            Return getDefaultModelBy_Marca()
+        End If
+        Dim m As Model = getModelByName(nombre.Trim)
+        If m IsNot Nothing Then
+            Return m
+        End If
+        Dim buscado As String = normalizaNombreDeModelo(nombre)
+        If buscado <> "" Then
+            For i As Integer = 1 To numero_de_modelos_speaker
+                If speakerModel(i) IsNot Nothing AndAlso normalizaNombreDeModelo(speakerModel(i).getName) = buscado Then
+                    Return speakerModel(i)
+                End If
+            Next
+        End If
+        Return getDefaultModelBy_Marca()
+    End Function
+
+    ''' <summary>
+    ''' Upper case without spaces, "_" and "-". A final extension made of letters (".txt", ".ddt")
+    ''' is dropped, a numeric one (the ".5" of "OLB1202.5") is kept.
+    ''' </summary>
+    Private Shared Function normalizaNombreDeModelo(ByVal nombre As String) As String
+        If nombre Is Nothing Then
+            Return ""
+        End If
+        Dim s As String = nombre.Trim.ToUpperInvariant
+        Dim punto As Integer = s.LastIndexOf(".")
+        If punto > 0 AndAlso punto < s.Length - 1 Then
+            Dim extension As String = s.Substring(punto + 1)
+            Dim soloLetras As Boolean = True
+            For Each c As Char In extension
+                If Not Char.IsLetter(c) Then
+                    soloLetras = False
+                End If
+            Next
+            If soloLetras Then
+                s = s.Substring(0, punto)
+            End If
+        End If
+        Return s.Replace(" ", "").Replace("_", "").Replace("-", "")
+    End Function
+
+    ''' <summary>
+    ''' Pushes the cabinet of every loaded model back so that nothing of it stands in front of the
+    ''' radiating plane x = 0: when the largest face x is above 0, the faces, the overhang vertices
+    ''' and the centre of gravity move by minus that amount. The radiating vertex stays where it
+    ''' is. Boxes built with their front at x = 0 (all autoCrear shapes) are left as they are,
+    ''' and a second call changes nothing.
+    ''' </summary>
+    Public Shared Sub tirar_cajas_para_atras()
+        For i As Integer = 1 To numero_de_modelos_speaker
+            If speakerModel(i) Is Nothing Then Continue For
+            Dim f As Wireframe = speakerModel(i).forma
+            If f Is Nothing OrElse f.numero_de_caras < 1 Then Continue For
+            Dim xMaximo As Double = Double.MinValue
+            For c As Integer = 1 To f.numero_de_caras
+                For v As Integer = 1 To f.cara(c).numero_de_vertices
+                    If f.cara(c).vertice(v).x > xMaximo Then
+                        xMaximo = f.cara(c).vertice(v).x
+                    End If
+                Next
+            Next
+            If xMaximo > 0.000001 AndAlso xMaximo < Double.MaxValue Then
+                For c As Integer = 1 To f.numero_de_caras
+                    For v As Integer = 1 To f.cara(c).numero_de_vertices
+                        f.cara(c).vertice(v).x -= xMaximo
+                    Next
+                Next
+                f.verticeSuperiorDeVolado.x -= xMaximo
+                f.verticeInferiorDeVolado.x -= xMaximo
+                f.centroDeGravedad.x -= xMaximo
+            End If
+        Next
+    End Sub
+
 End Class

@@ -162,7 +162,7 @@ Partial Public Class direct
         End If
 
 
-        coloresDelDirect.inicializar()
+        Config.coloresUI.inicializar()
         asignaNuevaCombinacionDeColoresDirect()
 
         Me.Text = Config.version
@@ -534,53 +534,6 @@ Partial Public Class direct
             Config.controles_deshabilitados = False
 
         End If
-    End Sub
-    Private Sub NumericUpDown520_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
-        ' Ignores value changes made while controls are being built or updated in code.
-        If Config.controles_deshabilitados Then
-            Exit Sub
-        End If
-
-        Dim cls As Cross_over
-        cls = project.getCrossover
-        ' sender is late-bound, so Value is resolved at run time.
-        cls.setFreq_de_corte(sender.value)
-        Manejador.variacion_en_sistema()
-
-        ' Speaker controls are refreshed after the crossover changes so they show the new
-        ' settings.
-        controles.actualiza_controles_speaker()
-    End Sub
-
-    Private Sub ComboBox219_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If Config.controles_deshabilitados Then
-            Exit Sub
-        End If
-
-        Dim cls As Cross_over
-        cls = project.getCrossover
-
-        cls.setType(sender.selectedindex)
-        Manejador.variacion_en_sistema()
-
-        controles.actualiza_controles_speaker()
-    End Sub
-
-    Private Sub ComboBox218_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If Config.controles_deshabilitados Then
-            Exit Sub
-        End If
-
-        Dim cls As Cross_over
-        cls = project.getCrossover
-        cls.setOrden(sender.selectedindex)
-
-        For i1 As Integer = 1 To project.numeroDeSpeakers
-        Next
-
-        Manejador.variacion_en_sistema()
-        controles.actualiza_controles_speaker()
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
