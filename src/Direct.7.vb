@@ -414,6 +414,9 @@ Partial Public Class direct
            Else
                MsgBox("Texture file lost. The image file must be located within the same folder as the project file. If the project and texture file are in a zip file, first unzip the complete file to a folder. Don`t save changes.")
                project.textura.texturaIsCargada = False
+               For contador_de_parametros = 1 To 6
+                   lector.ReadLine()
+               Next
            End If
        Else
            ' With no texture, 7 lines are skipped. This matches the loaded layout: file name, 5

@@ -1550,7 +1550,7 @@ Public Class ReportGenerator
             document.NewPage()
             document.Add(pTitulos)
 
-            gif = iTextSharp.text.Image.GetInstance(datosReporte.imagen(imagenActual), System.Drawing.Imaging.ImageFormat.Bmp)
+            gif = imagenParaPdf(datosReporte.imagen(imagenActual), System.Drawing.Imaging.ImageFormat.Bmp)
             gif.SetAbsolutePosition(100, 540)
 
             Dim wi = 400
@@ -1579,7 +1579,7 @@ Public Class ReportGenerator
 
                 imagenActual = imagen + 1
                 imagen = imagenActual
-                gif = iTextSharp.text.Image.GetInstance(datosReporte.imagen(imagenActual), System.Drawing.Imaging.ImageFormat.Bmp)
+                gif = imagenParaPdf(datosReporte.imagen(imagenActual), System.Drawing.Imaging.ImageFormat.Bmp)
                 gif.SetAbsolutePosition(100, 205)
 
 

@@ -127,7 +127,7 @@ Public Class SoundField2d_planview
             dibuja_audiencias(g, conSpl)
             dibuja_speakers(g)
             dibuja_microfonos(g)
-            If conSpl Then
+            If conSpl And colorDeCelda IsNot Nothing Then
                 g.DrawString("SPL at " & frecuenciaCalculada & " Hz", Font, Brushes.Black, 5, 5)
             End If
         End Using

@@ -345,7 +345,9 @@ Partial Public Class direct
             Else
                 MsgBox("Texture file lost. The image file must be located within the same folder as the project file. If the project and texture file are in a zip file, first unzip the complete file to a folder. Don`t save changes.")
                 project.textura.texturaIsCargada = False
-
+                For j = 1 To 5
+                    lector.ReadLine()
+                Next
             End If
         Else
             For j = 1 To 6
