@@ -1,0 +1,60 @@
+Imports System.Threading
+
+''' <summary>
+''' The program as the tests see it: one main window (direct), built and loaded once on its own
+''' UI thread, as the program starts it; every test that touches forms runs its body there.
+''' </summary>
+Public Module Programa
+    Private hilo As Thread
+    Private ventana As direct
+    Private listo As New ManualResetEvent(False)
+    Private falloAlCargar As Exception
+
+    Public ReadOnly Property principal As direct
+        Get
+            Arranca()
+            Return ventana
+        End Get
+    End Property
+
+    Private Sub Arranca()
+        SyncLock listo
+            If hilo Is Nothing Then
+                hilo = New Thread(AddressOf BucleUI)
+                hilo.SetApartmentState(ApartmentState.STA)
+                hilo.IsBackground = True
+                hilo.Start()
+            End If
+        End SyncLock
+        listo.WaitOne()
+        If falloAlCargar IsNot Nothing Then Throw New Exception("The main window did not load", falloAlCargar)
+    End Sub
+
+    Private Sub BucleUI()
+        Try
+            ventana = New direct
+            ventana.Show()
+            Application.DoEvents()
+        Catch ex As Exception
+            falloAlCargar = ex
+        End Try
+        listo.Set()
+        If falloAlCargar Is Nothing Then Application.Run(ventana)
+    End Sub
+
+    ''' <summary>
+    ''' Runs a test body on the UI thread, with the program loaded, and passes its failure on.
+    ''' </summary>
+    Public Sub EnUI(cuerpo As Action)
+        Dim f As direct = principal
+        Dim fallo As Exception = Nothing
+        f.Invoke(Sub()
+                     Try
+                         cuerpo()
+                     Catch ex As Exception
+                         fallo = ex
+                     End Try
+                 End Sub)
+        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
+    End Sub
+End Module
