@@ -26,8 +26,8 @@ Public Class Config
         Config.audienciasColoreadas = AUDIENCES_OWN_COLOR_OPTION
         Config.audienciaCreadaAManoSeraNueva = False
 
-        ' Only colouring mode, logo path, update check and zoom type are read back; everything
-        ' else keeps the defaults set above.
+        ' The preferences stored by guardarPreferencias are read back; everything else keeps the
+        ' defaults set above.
         recuperarPreferencias()
         revisaVersion()
 
@@ -208,6 +208,10 @@ Public Class Config
         pathDeContractorLogo = My.Settings.pathDeContractorLogo
         lookForUpdates = My.Settings.lookForUpdates
         tipoDeZoom = My.Settings.tipoDeZoom
+        unidad_de_medida = My.Settings.unidad_de_medida
+        Ancho_de_cuadrilatero = My.Settings.Ancho_de_cuadrilatero
+        Ancho_de_cuadrilatero_HD = My.Settings.Ancho_de_cuadrilatero_HD
+        laserEnabled = My.Settings.laser_enabled
 
     End Sub
 

@@ -152,6 +152,16 @@ Public Class Projecto
         lineArray(num).nombre = "Line Array " & CStr(num)
         lineArray(num).recibeModeloCajas(Models.speakerModel(1))
     End Sub
+    ''' <summary>
+    ''' Removes line array n; the later ones move down one place.
+    ''' </summary>
+    Public Sub borrarLineArray(n As Integer)
+        For i As Integer = n To numeroDeLineArrays - 1
+            lineArray(i) = lineArray(i + 1)
+        Next
+        lineArray(numeroDeLineArrays) = Nothing
+        numeroDeLineArrays -= 1
+    End Sub
     Public Sub resetASpeakersSeleccionados()
         For nsp As Integer = 1 To Me.numeroDeSpeakers
             If speaker(nsp).isSelected Then

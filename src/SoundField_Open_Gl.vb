@@ -130,12 +130,18 @@ Partial Class SoundField_Open_Gl
         End If
     End Sub
 
-    Private Sub lanzaOpenFile_textura()
+    Public Sub lanzaOpenFile_textura()
         Dim archivo As String = "C:\Users\Mivinex\Documents\Visual Studio 2010\Projects\añadir textura\aislando3opengl\87UWVJq.jpg"
         Dim dialogo As New OpenFileDialog
-        If dialogo.ShowDialog() = DialogResult.OK Then
-            archivo = dialogo.FileName
-        End If
+        If dialogo.ShowDialog() <> DialogResult.OK Then Exit Sub
+        archivo = dialogo.FileName
+        project.textura.texturePath = archivo
+        project.textura.textureFileName = IO.Path.GetFileName(archivo)
+        Using imagen As New Bitmap(archivo)
+            project.textura.anchoBitmap = imagen.Width
+            project.textura.largoBitmap = imagen.Height
+        End Using
+        project.textura.actualizarPuntos()
         project.textura.id_textura = cargar_textura_de_file(archivo)
         ' A texture name of 0 means no texture, so the flag is set only for a non-zero id.
         If project.textura.id_textura <> 0 Then

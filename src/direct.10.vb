@@ -436,7 +436,7 @@ Partial Public Class direct
         End If
     End Sub
 
-    Private Sub manejadorSaveAs()
+    Private Sub manejadorSaveAs() Handles SaveAsToolStripMenuItem.Click
         proyecto_guardado_boolean = False
         guardaVARIABLE_proyecto_MAIN()
         If Not proyecto_guardado_boolean Then

@@ -375,7 +375,7 @@ Partial Public Class direct
         End If
     End Sub
 
-    Private Sub manejadorSketchupFile()
+    Private Sub manejadorSketchupFile() Handles ImportSketchupModelToolStripMenuItem.Click
         Dim combo As New OpenFileDialog
         combo.RestoreDirectory = True
         combo.Filter = "Import file from Sketchup Plugin (*.dfmskp)|*.dfmskp"
