@@ -240,7 +240,8 @@ Public Class SoundField2d_planview
 
     Private Sub dibuja_una_caja(ByVal g As System.Drawing.Graphics, ByVal caja As Speakers)
         caja.actualizar_wireframe()
-        Using relleno As New SolidBrush(Colores.colorDeFacesSpeaker_NORMAL), borde As New Pen(Colores.colorNormalDeLineasSpeaker, 1)
+        ' Faces and edges both in the face colour: on the white plan a small box stays visible.
+        Using relleno As New SolidBrush(Colores.colorDeFacesSpeaker_NORMAL), borde As New Pen(Colores.colorDeFacesSpeaker_NORMAL, 1)
             For cara As Integer = 1 To caja.forma.numero_de_caras
                 Dim nv As Integer = caja.forma.cara(cara).numero_de_vertices
                 If nv >= 3 Then

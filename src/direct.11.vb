@@ -34,7 +34,10 @@ Partial Public Class direct
     End Sub
 
     Private Sub WireframeEditorToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles WireframeEditorToolStripMenuItem.Click
+        ' Building the form sets its spinners, whose handlers must not run yet.
+        Config.controles_deshabilitados = True
         dialogo_ModificadorDeWireframe.project = project
+        Config.controles_deshabilitados = False
         dialogo_ModificadorDeWireframe.setProyecto()
         dialogo_ModificadorDeWireframe.actualizarControles()
         dialogo_ModificadorDeWireframe.Show()
@@ -47,7 +50,9 @@ Partial Public Class direct
     End Sub
 
     Private Sub TextureEditorToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TextureEditorToolStripMenuItem.Click
+        Config.controles_deshabilitados = True
         dialogo_Image_Editor.textura = project.textura
+        Config.controles_deshabilitados = False
         dialogo_Image_Editor.inicializar()
         dialogo_Image_Editor.actualizarControles()
         dialogo_Image_Editor.Show()
