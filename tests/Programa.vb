@@ -32,7 +32,7 @@ Public Module Programa
 
     Private Sub BucleUI()
         Try
-            ventana = New direct
+            ventana = Global.QUARANEX.My.MyProject.Forms.direct
             ventana.Show()
             Application.DoEvents()
         Catch ex As Exception
