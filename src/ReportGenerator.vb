@@ -55,7 +55,8 @@ Public Class ReportGenerator
         ' points.
         document.SetPageSize(iTextSharp.text.PageSize.LETTER)
         ' FileMode.Create overwrites an existing file at the chosen path without asking again.
-        Dim Writer As iTextSharp.text.pdf.PdfWriter = iTextSharp.text.pdf.PdfWriter.GetInstance(document, New System.IO.FileStream(path, System.IO.FileMode.Create))
+        Dim archivo As New System.IO.FileStream(path, System.IO.FileMode.Create)
+        Dim Writer As iTextSharp.text.pdf.PdfWriter = iTextSharp.text.pdf.PdfWriter.GetInstance(document, archivo)
         document.Open()
         Dim numero_de_speakers_on = 0
 
@@ -104,8 +105,9 @@ Public Class ReportGenerator
         document = addTextoIxdezo12_seguranca(document)
 
         ' Closing the document writes the end of the PDF. A file left without this step is
-        ' incomplete.
+        ' incomplete. The served iTextSharp leaves the file itself open, so it is closed here.
         document.Close()
+        archivo.Close()
     End Sub
 
     Private Function addImagenesTitulo(ByVal document As iTextSharp.text.Document)
