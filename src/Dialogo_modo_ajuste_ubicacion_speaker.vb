@@ -92,7 +92,7 @@ Public Class Dialogo_modo_ajuste_ubicacion_speaker
 
 
         variacion_en_sistema()
-        c_speaker(datosModoAjustePosicionSpeaker.nDeSpeakerActual).actualizar()
+        actualiza_controles_speaker()
     End Sub
 
     Private Sub backwards_Click(sender As System.Object, e As System.EventArgs) Handles backwards.Click

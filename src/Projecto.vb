@@ -259,6 +259,15 @@ Public Class Projecto
                     .plano(n).actualizar_puntos()
                 End If
             Next n
+
+            For n As Integer = 1 To .numeroDeLineArrays
+                If .lineArray(n).isOn Then
+                    .lineArray(n).ubicacion.x -= p1.x
+                    .lineArray(n).ubicacion.y -= p1.y
+                    .lineArray(n).ubicacion.z -= p1.z
+                    .lineArray(n).actualizarPuntos()
+                End If
+            Next n
             ' Line vertices are rebuilt from p1 and p2, while mesh points below are shifted in
             ' place.
             For n As Integer = 1 To .dibujo.numero_de_lineas

@@ -521,7 +521,7 @@ Partial Public Class SoundField_Open_Gl
                 Me.project.mic(sm).image.setUbicacionXYZ(datosModoPuntoPiso.pCandidato.x, datosModoPuntoPiso.pCandidato.y, datosModoPuntoPiso.pCandidato.z)
                 Me.project.mic(sm).image.actualizar_puntos()
                 Me.project.mic(sm).setOn(True)
-                c_mic(sm).actualizar()
+                actualiza_controles_mics()
 
                 Manejador.variacion_en_sistema()
 
@@ -605,7 +605,7 @@ Partial Public Class SoundField_Open_Gl
             Me.project.mic(cara).image.setUbicacionXYZ(datosModoPuntoEnWireframe.pCandidato.x, datosModoPuntoEnWireframe.pCandidato.y, datosModoPuntoEnWireframe.pCandidato.z)
             Me.project.mic(cara).image.actualizar_puntos()
             Me.project.mic(cara).setOn(True)
-            c_mic(cara).actualizar()
+            actualiza_controles_mics()
             Manejador.variacion_en_sistema()
         End If
 
