@@ -85,7 +85,7 @@ Partial Class SoundField_Open_Gl
                 ' The file is uploaded once per control. The flag is never cleared here, so a
                 ' changed path is not reloaded by this method.
                 If Not texturaCargadaLocalmente Then
-                    cargar_textura_de_file(project.textura.texturePath)
+                    project.textura.id_textura = cargar_textura_de_file(project.textura.texturePath)
                     texturaCargadaLocalmente = True
                 End If
 

@@ -504,6 +504,8 @@ Partial Public Class direct
                 arch.Close()
                 arch.Dispose()
             Else
+                ' The buffer holds the old text again; the dialog must write the project as it is now.
+                guardaVARIABLE_proyecto_MAIN()
                 GuardaProyectoDirect.ShowDialog()
             End If
             Return True
@@ -527,6 +529,8 @@ Partial Public Class direct
             datosReporte.reset()
             FuncionesGlobales.resetBarrasSpl()
             Manejador.texturaReemplazada()
+            ' The reset keeps only line array 1, so the panel goes back to it.
+            Controles.c_linearray_inicial.lineArray = project.lineArray(1)
             Controles.adaptarse_a_project(project)
             Me.Text = Config.version
             proyecto_guardado_boolean = False
@@ -534,6 +538,10 @@ Partial Public Class direct
             ruta_proyecto_guardado = ""
             Controles.actualiza_controles()
             Manejador.variacion_en_sistema()
+            ' The reset project is what confirmQuit now takes as unchanged, as after start-up.
+            guardaVARIABLE_proyecto_MAIN()
+            proyecto_nuevo_after_load = proyectoEnTexto.ToString
+            proyectoEnTexto.Length = 0
         End If
     End Sub
     Private Sub NewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewToolStripMenuItem.Click
