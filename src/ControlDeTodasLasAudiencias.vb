@@ -53,9 +53,22 @@ Public Class ControlDeTodasLasAudiencias
     Dim i As Integer
 
     For i = 1 To project.numeroDePlanos
+      If c_audiencia(i) Is Nothing Then añadeFila(i)
       c_audiencia(i).setAudiencia(project.plano(i))
       c_audiencia(i).actualizar()
     Next
+  End Sub
+
+  ''' <summary>
+  ''' A row for plane n, added after inicializar, placed as inicializar places the others.
+  ''' </summary>
+  Public Sub añadeFila(n As Integer)
+    c_audiencia(n) = New ControlAudiencia
+    c_audiencia(n).setAudiencia(project.plano(n))
+    c_audiencia(n).actualizar()
+    c_audiencia(n).panel_de_ubicacion.Parent = Me.panel_audiences_location
+    c_audiencia(n).panel_de_ubicacion.Left = 0
+    c_audiencia(n).panel_de_ubicacion.Top = 10 + (n - 1) * 30
   End Sub
 
   Public Sub actualizarControles()

@@ -49,9 +49,22 @@ Public Class ControlDeTodosLosMicrofonos
     Public Sub adaptarseAProject(ByVal p As Projecto)
         project = p
         For n = 1 To project.numeroDeMics
+            If c_mic(n) Is Nothing Then añadeFila(n)
             c_mic(n).setMic(project.mic(n))
             c_mic(n).actualizar()
         Next
+    End Sub
+
+    ''' <summary>
+    ''' A row for mic n, added after inicializar, placed as inicializar places the others.
+    ''' </summary>
+    Public Sub añadeFila(n As Integer)
+        c_mic(n) = New Control_Microfono()
+        c_mic(n).setMic(project.mic(n))
+        c_mic(n).actualizar()
+        c_mic(n).Parent = Me
+        c_mic(n).Left = 13
+        c_mic(n).Top = 30 + (n - 1) * 30
     End Sub
 
     Public Sub actualizarControles()

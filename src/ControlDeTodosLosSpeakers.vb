@@ -33,9 +33,22 @@ Public Class ControlDeTodosLosSpeakers
     Public Sub adaptarseAProject(ByVal project_ As Projecto)
         Dim i As Integer
         For i = 1 To project.numeroDeSpeakers
+            If c_speaker(i) Is Nothing Then añadeFila(i)
             c_speaker(i).recibe_speaker(project.speaker(i))
             c_speaker(i).actualizar()
         Next
+    End Sub
+
+    ''' <summary>
+    ''' A row for speaker n, added after inicializar, placed as inicializar places the others.
+    ''' </summary>
+    Public Sub añadeFila(n As Integer)
+        c_speaker(n) = New Control_Speaker
+        c_speaker(n).recibe_speaker(project.speaker(n))
+        c_speaker(n).actualizar()
+        c_speaker(n).panelubicacion.Parent = panel_speakers_location
+        c_speaker(n).panelubicacion.Left = 0
+        c_speaker(n).panelubicacion.Top = (n - 1) * 26
     End Sub
 
     Public Sub actualizarControles()

@@ -392,6 +392,26 @@ Public Class Controles
     Public Shared Sub adaptarse_a_project(ByVal project_ As Projecto)
         ' project is replaced first, because every shared method here reads it.
         project = project_
+        ' A project with more items than before gets hidden rows for the new ones; the readers
+        ' place them with ubica_control_*_por_numero.
+        For i = 1 To project.numeroDeSpeakers
+            If c_speaker(i) Is Nothing Then
+                c_speaker(i) = New Control_Speaker
+                c_speaker(i).recibe_speaker(project.speaker(i))
+            End If
+        Next
+        For i = 1 To project.numeroDeMics
+            If c_mic(i) Is Nothing Then
+                c_mic(i) = New Control_Microfono
+                c_mic(i).setMic(project.mic(i))
+            End If
+        Next
+        For i = 1 To project.numeroDePlanos
+            If c_audiencia(i) Is Nothing Then
+                c_audiencia(i) = New ControlAudiencia
+                c_audiencia(i).setAudiencia(project.plano(i))
+            End If
+        Next
         controlSpeakers.adaptarseAProject(project_)
         controlAudiencias.adaptarseAProject(project_)
         controlMics.adaptarseAProject(project_)
@@ -494,6 +514,7 @@ Public Class Controles
         c_speaker(project.numeroDeSpeakers) = New Control_Speaker
         c_speaker(project.numeroDeSpeakers).recibe_speaker(project.speaker(project.numeroDeSpeakers))
         c_speaker(project.numeroDeSpeakers).actualizar()
+        controlSpeakers.añadeFila(project.numeroDeSpeakers)
 
     End Sub
 
@@ -505,6 +526,7 @@ Public Class Controles
         c_mic(project.numeroDeMics) = New Control_Microfono
         c_mic(project.numeroDeMics).setMic(project.mic(project.numeroDeMics))
         c_mic(project.numeroDeMics).actualizar()
+        controlMics.añadeFila(project.numeroDeMics)
 
     End Sub
     ''' <summary>
@@ -514,6 +536,7 @@ Public Class Controles
         c_audiencia(project.numeroDePlanos) = New ControlAudiencia
         c_audiencia(project.numeroDePlanos).setAudiencia(project.plano(project.numeroDePlanos))
         c_audiencia(project.numeroDePlanos).actualizar()
+        controlAudiencias.añadeFila(project.numeroDePlanos)
     End Sub
 
     Shared Sub esconde_todo()

@@ -98,10 +98,8 @@ Public Class MenuTests
     Public Sub RespuestaDeFrecuenciaYProyecto()
         EnUI(Sub()
                  Dim f = Programa.principal
-                 Dim abiertas = Application.OpenForms.Count
                  f.FrequencyResponseToolStripMenuItem.PerformClick()
-                 Dim ventana = Application.OpenForms(Application.OpenForms.Count - 1)
-                 Assert.IsType(Of Respuesta_de_frecuencia)(ventana.Controls(0))
+                 Dim ventana = Application.OpenForms.Cast(Of Form).Last(Function(v) v.Controls.Count > 0 AndAlso TypeOf v.Controls(0) Is Respuesta_de_frecuencia)
                  ventana.Close()
                  f.project.datos.projectName = "Teatro"
                  f.ProjectAndReportToolStripMenuItem.PerformClick()

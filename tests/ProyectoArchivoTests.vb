@@ -217,4 +217,21 @@ Public Class ProyectoArchivoTests
                  Assert.Equal(-6.5, p.lineArray(1).ubicacion.x)
              End Sub)
     End Sub
+    <Fact>
+    Public Sub UnProyectoConMasMicsQueFilasSeAbreConUnaFilaParaCadaMic()
+        EnUI(Sub()
+                 Dim f = Programa.principal
+                 Nuevo(f)
+                 Dim k = Array.IndexOf(Controles.controlMics.c_mic, Nothing, 1)
+                 f.project.setNumero_maximo_de_mics(k)
+                 Dim ruta = Temporal("mas_mics.quaranex")
+                 Guarda(f, ruta)
+                 Nuevo(f)
+                 Abre(f, ruta)
+                 Assert.Equal(k, f.project.numeroDeMics)
+                 Assert.Equal(CStr(k), Controles.controlMics.c_mic(k).jSet.Text)
+                 Assert.Equal(CStr(k), Controles.c_mic(k).jSet.Text)
+                 Nuevo(f)
+             End Sub)
+    End Sub
 End Class
