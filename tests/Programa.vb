@@ -24,6 +24,7 @@ Public Module Programa
                 hilo.SetApartmentState(ApartmentState.STA)
                 hilo.IsBackground = True
                 hilo.Start()
+                AddHandler AppDomain.CurrentDomain.ProcessExit, AddressOf Cierra
             End If
         End SyncLock
         listo.WaitOne()
@@ -40,6 +41,20 @@ Public Module Programa
         End Try
         listo.Set()
         If falloAlCargar Is Nothing Then Application.Run(ventana)
+    End Sub
+
+    ''' <summary>
+    ''' Ends the UI thread before the process ends, with the project counted as saved so that
+    ''' closing the main window asks nothing.
+    ''' </summary>
+    Private Sub Cierra(sender As Object, e As EventArgs)
+        If falloAlCargar IsNot Nothing OrElse ventana Is Nothing Then Return
+        ventana.Invoke(Sub()
+                           ventana.guardaVARIABLE_proyecto_MAIN()
+                           ventana.proyecto_guardado_boolean = True
+                           Application.ExitThread()
+                       End Sub)
+        hilo.Join(10000)
     End Sub
 
     ''' <summary>
