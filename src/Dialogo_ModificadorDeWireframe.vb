@@ -167,12 +167,12 @@ Public Class dialogo_ModificadorDeWireframe
 
         ' Con respecto a Dibujo en Memoria
         For a = 1 To dibujoOriginal.numero_de_lineas
-            project.dibujo.linea(a).p1.x = dibujoMemoria.linea(a).p1.x
-            project.dibujo.linea(a).p1.y = dibujoMemoria.linea(a).p1.y
-            project.dibujo.linea(a).p1.z = dibujoMemoria.linea(a).p1.z
-            project.dibujo.linea(a).p2.x = dibujoMemoria.linea(a).p2.x
-            project.dibujo.linea(a).p2.y = dibujoMemoria.linea(a).p2.y
-            project.dibujo.linea(a).p2.z = dibujoMemoria.linea(a).p2.z
+            project.dibujo.linea(a).vertice1.x = dibujoMemoria.linea(a).p1.x
+            project.dibujo.linea(a).vertice1.y = dibujoMemoria.linea(a).p1.y
+            project.dibujo.linea(a).vertice1.z = dibujoMemoria.linea(a).p1.z
+            project.dibujo.linea(a).vertice2.x = dibujoMemoria.linea(a).p2.x
+            project.dibujo.linea(a).vertice2.y = dibujoMemoria.linea(a).p2.y
+            project.dibujo.linea(a).vertice2.z = dibujoMemoria.linea(a).p2.z
         Next
 
         For a = 1 To project.dibujo.mesh.numeroDeTriangulos
@@ -183,6 +183,7 @@ Public Class dialogo_ModificadorDeWireframe
             Next
         Next
 
+        project.dibujo.actualizarPuntos()
         Manejador.variacion_en_sistema()
 
         Me.Close()

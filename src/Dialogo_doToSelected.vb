@@ -19,6 +19,7 @@ Public Class Dialogo_doToSelected
                 jModelos.Items.Add(Models.speakerModel(i).getName)
             Next
         End With
+        jLayers.Items.Clear()
         For i = 1 To acceso.project.numeroDeLayers
             jLayers.Items.Add(acceso.project.layer(i).getNombre)
         Next

@@ -17,7 +17,10 @@ Public Module FuncionesGlobales
     End Sub
 
     Public Sub muestraDoToSelected()
+        ' Building the form checks jOn, whose handler must not run before inicializar.
+        Config.controles_deshabilitados = True
         Dialogo_doToSelected.inicializar()
+        Config.controles_deshabilitados = False
         Dialogo_doToSelected.Visible = True
     End Sub
 

@@ -559,7 +559,7 @@ Public Class SideView
                     If posicion.z <= 0 Then
                         spl = 0.0
                     Else
-                        spl = calcula_spl_en3(posicion, frecuenciaParaGenerar, Me.soundfield.fase_activada, Me.soundfield.ancho_de_banda)
+                        spl = calcula_spl_en3(posicion, soundfield.frecuencia_f1, Me.soundfield.fase_activada, Me.soundfield.ancho_de_banda)
                     End If
                     lapizSPL.Color = get_color_from_spl(spl)
                     g2d.DrawLine(lapizSPL, x, y, x + 2, y + 2)

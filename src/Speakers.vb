@@ -387,7 +387,7 @@ Imports OpenTK
             Else
                 reduccion_de_crossover = 0
             End If
-            constante_gain(indice_frecuencia) = 10 ^ ((modelo.getMaxSpl + gain) / constante_divisor)
+            constante_gain(indice_frecuencia) = 10 ^ ((modelo.getMaxSpl + gain + reduccion_de_crossover) / constante_divisor)
             reduccion_de_frecuencia = modelo.reduccion_frecuencia(indice_frecuencia)
             constante_reduccion_frecuencia(indice_frecuencia) = 10 ^ (reduccion_de_frecuencia / constante_divisor)
             constante_multiplicada_para_amplitud(indice_frecuencia) = constante_gain(indice_frecuencia) * constante_reduccion_frecuencia(indice_frecuencia)
