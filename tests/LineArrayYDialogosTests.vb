@@ -6,6 +6,17 @@ Imports System.Reflection
 ''' </summary>
 Public Class LineArrayYDialogosTests
 
+    ''' <summary>
+    ''' Lets the main window repaint what a closed dialog uncovered, so no paint is still running
+    ''' on the UI thread when the test process ends.
+    ''' </summary>
+    Private Shared Sub Reposa()
+        For i As Integer = 1 To 5
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Next
+    End Sub
+
     <Fact>
     Public Sub LaAberturaDeUnaCajaInclinaYMueveLasDeAbajo()
         EnUI(Sub()
@@ -61,6 +72,8 @@ Public Class LineArrayYDialogosTests
                      Assert.True(splEn(xDelante, y) > splEn(xDetras, y) + 6)
                  Finally
                      panel.jEstado.Checked = False
+                     f.tabControles.SelectedTab = f.Speakers_tab
+                     Reposa()
                  End Try
              End Sub)
     End Sub
@@ -104,6 +117,7 @@ Public Class LineArrayYDialogosTests
                      a.resetSpeaker() : b.resetSpeaker()
                      a.setModelo(modelo) : b.setModelo(modelo)
                      QUARANEX.My.MyProject.Forms.Dialogo_doToSelected.Close()
+                     Reposa()
                  End Try
              End Sub)
     End Sub
@@ -116,6 +130,7 @@ Public Class LineArrayYDialogosTests
                  Dim d = QUARANEX.My.MyProject.Forms.Dialogo_doToSelected
                  Assert.Equal(acceso.project.numeroDeLayers, d.jLayers.Items.Count)
                  d.Close()
+                 Reposa()
              End Sub)
     End Sub
 
@@ -182,6 +197,7 @@ Public Class LineArrayYDialogosTests
                  Assert.Equal(1, dibujo.linea(1).vertice2.x, 9)
                  Assert.Equal(3, dibujo.linea(1).vertice2.z, 9)
                  Assert.Equal(2, dibujo.linea(1).p2.y, 9)
+                 Reposa()
              End Sub)
     End Sub
 End Class
