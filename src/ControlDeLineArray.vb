@@ -53,7 +53,7 @@ Public Class ControlDeLineArray
         jZ.Value = lineArray.ubicacion.z / Config.unidad_de_medida
 
         jInclinacion.Value = lineArray.inclinacionBumper
-        jRotacion.Value = lineArray.rotacionBumper
+        jRotacion.Value = -lineArray.rotacionBumper
 
         'Mostrar cajas
         If lineArray.numeroDeCajas < lineArray.numeroMaximoDeCajas Then
@@ -234,8 +234,9 @@ Public Class ControlDeLineArray
 
         Dim i As Integer
         For i = 1 To project.numeroDeLineArrays
-            ' Names are compared exactly, and the first rig with a matching name wins.
-            If (jName.Text.Equals(project.lineArray(i).nombre)) Then
+            ' The list holds the rigs in project order, so the picked place is the rig, also when
+            ' two rigs share a name.
+            If (i = jName.SelectedIndex + 1) Then
                 setLineArray(project.lineArray(i))
                 actualizarControles()
                 Exit For

@@ -119,6 +119,7 @@ Public Class Control_Microfono
             nuevaPosicion.z = posicionActual.z + 5
         End If
         CamaraDeVideo.setApunta_y_Ubicacion_a_la_que_hay_que_ir(posicionActual, nuevaPosicion)
+        Manejador.ultimaVentana3dOcupada.IrDondeHayQueIr(20, 1000)
     End Sub
 
     Private Sub jColorButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles jColorButton.Click

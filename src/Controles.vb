@@ -387,7 +387,11 @@ Public Class Controles
         memoria_de_numero_de_speakers = project.numeroDeSpeakers
         memoria_de_numero_de_mics = project.numeroDeMics
         memoria_de_numero_de_audiencias = project.numeroDePlanos
-
+        ' A file gives only what it holds: the line arrays and the drawing's triangles of the
+        ' project before go, as with New. The DirectFM_002 reader reads both anew.
+        project.numeroDeLineArrays = 1
+        project.lineArray(1).reset()
+        project.dibujo.mesh.resetMesh()
     End Sub
     Public Shared Sub adaptarse_a_project(ByVal project_ As Projecto)
         ' project is replaced first, because every shared method here reads it.
@@ -415,6 +419,10 @@ Public Class Controles
         controlSpeakers.adaptarseAProject(project_)
         controlAudiencias.adaptarseAProject(project_)
         controlMics.adaptarseAProject(project_)
+        ' The line-array panel and the side view show the project's first line array.
+        c_linearray_inicial.setLineArray(project.lineArray(1))
+        controlSideView.lineArrayExterno = project.lineArray(1)
+        controlSideView.dibujaElMundo()
 
     End Sub
 

@@ -161,4 +161,15 @@ Public Class Dialogo_BarraSPL
             UTILITARIO.TextBox1.Text = texto
         End If
     End Sub
+
+    ''' <summary>
+    ''' The designer code sets the spinners' values, which raise their handlers; they are held
+    ''' until InitializeComponent has finished, so building the form changes no setting.
+    ''' </summary>
+    Sub New()
+        Dim guardado As Boolean = Config.controles_deshabilitados
+        Config.controles_deshabilitados = True
+        InitializeComponent()
+        Config.controles_deshabilitados = guardado
+    End Sub
 End Class

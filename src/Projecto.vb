@@ -722,6 +722,7 @@ Public Class Projecto
             speaker(nSpeaker).setLayer(1)
             speaker(nSpeaker).setSelected(False)
         Next
+        global_crossover = New Cross_over(100, Cross_over.TYPE_LINKWITZ_RILEY, Cross_over.SLOPE_24dB_OCT)
         Me.numeroDeMics = Me.numero_por_defecto_de_mics
         Microfono.numero_de_microfonos_creados = numero_por_defecto_de_mics
         For nmic As Integer = 1 To Me.numeroDeMics

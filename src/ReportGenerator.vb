@@ -113,6 +113,7 @@ Public Class ReportGenerator
     Private Function addImagenesTitulo(ByVal document As iTextSharp.text.Document)
 
         document = addLogoDirect(document)
+        document = addImagenPrincipal(document)
         Return document
     End Function
     Private Function addImagenPrincipal(ByVal document As iTextSharp.text.Document)

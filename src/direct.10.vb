@@ -376,10 +376,6 @@ Partial Public Class direct
 
         Next
         lector.Close()
-        If project.numeroDeLineArrays > 0 Then
-            Controles.c_linearray_inicial.lineArray = project.lineArray(1)
-
-        End If
 
 
         Controles.adaptarse_a_project(project)
@@ -529,8 +525,6 @@ Partial Public Class direct
             datosReporte.reset()
             FuncionesGlobales.resetBarrasSpl()
             Manejador.texturaReemplazada()
-            ' The reset keeps only line array 1, so the panel goes back to it.
-            Controles.c_linearray_inicial.lineArray = project.lineArray(1)
             Controles.adaptarse_a_project(project)
             Me.Text = Config.version
             proyecto_guardado_boolean = False

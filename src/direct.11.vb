@@ -27,6 +27,14 @@ Partial Public Class direct
         Manejador.variacion_en_sistema()
     End Sub
 
+    ''' <summary>
+    ''' The same window as the 3D view's "Freq R": titled, and redrawn by Manejador when the
+    ''' project changes.
+    ''' </summary>
+    Private Sub FrequencyResponseToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FrequencyResponseToolStripMenuItem.Click
+        crea_new_frequency_response()
+    End Sub
+
     Private Sub ProjectAndReportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ProjectAndReportToolStripMenuItem.Click
         Dialogo_Project.inicializar(project)
         Dialogo_Project.actualizar()

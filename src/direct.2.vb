@@ -441,7 +441,7 @@ Partial Public Class direct
     End Sub
 
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FrequencyResponseToolStripMenuItem.Click
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         Config.controles_deshabilitados = True
         Dim auxiliar As New Form

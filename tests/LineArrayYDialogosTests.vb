@@ -42,6 +42,21 @@ Public Class LineArrayYDialogosTests
              End Sub)
     End Sub
 
+    <Fact>
+    Public Sub LaRotacionEscritaSigueAlRefrescarElPanel()
+        EnUI(Sub()
+                 Dim panel = Controles.c_linearray_inicial
+                 Try
+                     panel.jRotacion.Value = 15
+                     Assert.Equal(-15.0, panel.lineArray.rotacionBumper)
+                     panel.actualizarControles()
+                     Assert.Equal(15D, panel.jRotacion.Value)
+                 Finally
+                     panel.jRotacion.Value = 0
+                 End Try
+             End Sub)
+    End Sub
+
     ''' <summary>
     ''' Generate paints each point with the colour of the side view's SPL there; in front of the
     ''' array it is louder than behind it.
@@ -158,6 +173,8 @@ Public Class LineArrayYDialogosTests
                  Dim dialogo = QUARANEX.My.MyProject.Forms.Dialogo_globalCrossover
                  Config.controles_deshabilitados = False
                  Try
+                     ' New switches every speaker's crossover on; this one starts without it.
+                     s.set_crossover_On(False)
                      Dim sinCrossover = niveles()
                      s.set_crossover_On(True)
                      s.setUseGlobalCrossover(True)

@@ -23,6 +23,29 @@ Public Class MenuTests
                  Assert.Same(ultimo, p.lineArray(n - 1))
                  Assert.Same(ultimo, Controles.c_linearray_inicial.lineArray)
                  Assert.Same(ultimo, Controles.controlSideView.lineArrayExterno)
+                 ' The new one takes the count's name, which the last one already has; its place
+                 ' in the list still picks it.
+                 f.NewLineArrayToolStripMenuItem.PerformClick()
+                 Dim nuevo = p.lineArray(n)
+                 Assert.Equal(ultimo.nombre, nuevo.nombre)
+                 Dim panel = Controles.c_linearray_inicial
+                 panel.jName.SelectedIndex = n - 2
+                 panel.jName.SelectedIndex = n - 1
+                 Assert.Same(nuevo, panel.lineArray)
+                 f.ToolStripMenuItem2.PerformClick()
+                 f.ToolStripMenuItem2.PerformClick()
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ConstruirEscalaSplYAtenuacionNoCambiaLaConfiguracion()
+        EnUI(Sub()
+                 Dim valores = Function() New Double() {Config.minimoSplParaColores, Config.rangoDinamicoParaListaDeColoresSPL,
+                     Config.minimoSplParaBarras, Config.maximoSplParaBarras, Config.reduccionRelativa, Config.temperatura, Config.humedad}
+                 Dim antes = valores()
+                 Using escala As New Dialogo_BarraSPL, aire As New Dialogo_atenuacionAire
+                     Assert.Equal(antes, valores())
+                 End Using
              End Sub)
     End Sub
 
@@ -100,6 +123,10 @@ Public Class MenuTests
                  Dim f = Programa.principal
                  f.FrequencyResponseToolStripMenuItem.PerformClick()
                  Dim ventana = Application.OpenForms.Cast(Of Form).Last(Function(v) v.Controls.Count > 0 AndAlso TypeOf v.Controls(0) Is Respuesta_de_frecuencia)
+                 Dim grafica = CType(ventana.Controls(0), Respuesta_de_frecuencia).canvas
+                 Dim antes = grafica.Image
+                 Manejador.variacion_en_sistema()
+                 Assert.NotSame(antes, grafica.Image)
                  ventana.Close()
                  f.project.datos.projectName = "Teatro"
                  f.ProjectAndReportToolStripMenuItem.PerformClick()

@@ -122,8 +122,10 @@ Public Class ProyectoArchivoTests
                  Nuevo(f)
                  f.project.crearNuevoLineArray()
                  Controles.c_linearray_inicial.lineArray = f.project.lineArray(2)
+                 f.project.getCrossover.setFreq_de_corte(150)
                  Nuevo(f)
                  Assert.Same(f.project.lineArray(1), Controles.c_linearray_inicial.lineArray)
+                 Assert.Equal(100.0, f.project.getCrossover.getFreq_de_corte)
                  ' A second New on the untouched new project asks nothing (a question would be
                  ' closed as Cancel and leave the project as it was).
                  f.proyecto_guardado_boolean = False
@@ -154,7 +156,20 @@ Public Class ProyectoArchivoTests
                  l.AddRange({"SECCION", "TEXTURAS", "False", "", "0", "0", "0", "0", "20", "35"})
                  Dim ruta = Temporal("antiguo.quaranex")
                  File.WriteAllText(ruta, String.Join(vbCrLf, l) & vbCrLf)
+                 p.crearNuevoLineArray()
+                 p.lineArray(2).setOn(True)
+                 Controles.c_linearray_inicial.setLineArray(p.lineArray(2))
+                 Controles.controlSideView.lineArrayExterno = p.lineArray(2)
+                 p.dibujo.mesh.numeroDeTriangulos = 1
+                 p.dibujo.mesh.tr(1) = New Triangulos
                  Abre(f, ruta)
+
+                 ' The format has no line arrays and no triangles: none stay from before, and the
+                 ' panel and the side view show line array 1.
+                 Assert.Equal(1, p.numeroDeLineArrays)
+                 Assert.Equal(0, p.dibujo.mesh.numeroDeTriangulos)
+                 Assert.Same(p.lineArray(1), Controles.c_linearray_inicial.lineArray)
+                 Assert.Same(p.lineArray(1), Controles.controlSideView.lineArrayExterno)
 
                  Assert.Equal(1, p.numeroDeSpeakers)
                  Assert.Equal(2.5, p.speaker(1).forma.ubicacion.x)

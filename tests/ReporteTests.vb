@@ -7,12 +7,12 @@ Public Class ReporteTests
     ''' Every report goes to the same file, as when the user exports again over the last one, so a
     ''' file left open by one export makes the next one fail.
     ''' </summary>
-    Private Shared Function escribeYLee(r As ReportGenerator) As String
+    Private Shared Function escribeYLee(r As ReportGenerator, Optional paginas As Integer = 0) As String
         Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "reporte_test.pdf")
         GetType(ReportGenerator).GetMethod("_EscribePDF", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(r, {path})
         Dim lector As New iTextSharp.text.pdf.PdfReader(IO.File.ReadAllBytes(path))
         Dim texto As New Text.StringBuilder
-        For pagina = 1 To lector.NumberOfPages
+        For pagina = 1 To If(paginas > 0, paginas, lector.NumberOfPages)
             texto.Append(Text.Encoding.ASCII.GetString(lector.GetPageContent(pagina)))
         Next
         Return texto.ToString()
@@ -37,6 +37,30 @@ Public Class ReporteTests
                  Finally
                      p.datos.projectName = ""
                      p.speaker(1).setOn(False)
+                     datosReporte.reset()
+                 End Try
+             End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The image ticked as cover image goes on the title page, with the logos there.
+    ''' </summary>
+    <Fact>
+    Public Sub LaImagenDePortadaVaEnLaPrimeraPagina()
+        EnUI(Sub()
+                 Dim r As New ReportGenerator
+                 Try
+                     datosReporte.recibeImagen(New Bitmap(200, 100))
+                     r.Visible = True
+                     r.inicializar(Programa.principal.project)
+                     Dim imagenesEnPortada = Function() Text.RegularExpressions.Regex.Matches(escribeYLee(r, 1), "\sDo\s").Count
+                     Dim sinPortada As Integer = imagenesEnPortada()
+                     r.jNumeroDeImagen.Value = 1
+                     r.jCheckPrincipal.Checked = True
+                     Assert.Equal(1, datosReporte.numeroDeImagenPrincipal)
+                     Assert.Equal(sinPortada + 1, imagenesEnPortada())
+                 Finally
+                     r.Close()
                      datosReporte.reset()
                  End Try
              End Sub)

@@ -220,6 +220,32 @@ Public Class Vista3dTests
     End Sub
 
     <Fact>
+    Public Sub LocalizarUnMicLlevaLaCamaraAlMomento()
+        EnUI(Sub()
+                 Dim camara = Manejador.ultimaVentana3dOcupada.camara
+                 Dim mic = acceso.project.mic(1)
+                 Dim antes As New punto3d, objetivo As New punto3d, lugar As New punto3d
+                 antes.setPoint3d(mic.image.ubicacion)
+                 objetivo.setPoint3d(camara.getObjetivo)
+                 lugar.setPoint3d(camara.getUbicacion)
+                 Dim f = Programa.principal
+                 Try
+                     f.tabControles.SelectedTab = f.Mics_tab
+                     mic.image.setUbicacionXYZ(3, 4, 0)
+                     Controles.controlMics.c_mic(1).jBotonLocate.PerformClick()
+                     ' 10 m out along the mic's direction from the origin and 5 m up, aiming at it.
+                     Assert.Equal(9, camara.getUbicacion.x, 6) : Assert.Equal(12, camara.getUbicacion.y, 6) : Assert.Equal(5, camara.getUbicacion.z, 6)
+                     Assert.Equal(3, camara.getObjetivo.x, 6) : Assert.Equal(4, camara.getObjetivo.y, 6)
+                 Finally
+                     f.tabControles.SelectedTab = f.Speakers_tab
+                     mic.image.setUbicacionXYZ(antes.x, antes.y, antes.z)
+                     camara.setUbicacionXYZ(lugar.x, lugar.y, lugar.z)
+                     camara.setObjetivo(objetivo.x, objetivo.y, objetivo.z)
+                 End Try
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ElAjusteFinoMueveElSpeakerYSuFilaLoMuestra()
         EnUI(Sub()
                  Dim pr = acceso.project
