@@ -75,7 +75,13 @@ Public Class BarraSpl
                 g.DrawString(CStr(j), fuente, Brushes.White, CSng(PictureBox1.Width / 2 + 10), CSng(PictureBox1.Height - posicion_y), por_x)
             End If
         Next j
+        g.Dispose()
+        lapiz.Dispose()
+        fuente.Dispose()
+        por_x.Dispose()
+        Dim anterior As Image = PictureBox1.Image
         PictureBox1.Image = bmp
+        If anterior IsNot Nothing Then anterior.Dispose()
     End Sub
     '''''''''''''''''''''''''''''''''''''''''''''''
     Public Sub PintaBarraSplrespaldo()
