@@ -769,10 +769,9 @@ Public Class CamaraDeVideo
 
         directorUbicacionApunta = CType(Calculador.rotar_en_y(directorUbicacionApunta, valor), punto3d)
         directorUbicacionApunta = CType(Calculador.rotar_en_z(directorUbicacionApunta, anguloCancelacionActual), punto3d)
-        ' x and y keep the signs ubicacion had before the call, so the camera stays in its XY
-        ' quadrant. A coordinate that was exactly 0 stays 0, because Math.Sign(0) is 0.
-        ubicacion.x = Math.Abs(directorUbicacionApunta.x + apunta.x) * Math.Sign(ubicacion.x)
-        ubicacion.y = Math.Abs(directorUbicacionApunta.y + apunta.y) * Math.Sign(ubicacion.y)
+        ' The rotated offset is added back to the target, so the camera stays on its orbit.
+        ubicacion.x = directorUbicacionApunta.x + apunta.x
+        ubicacion.y = directorUbicacionApunta.y + apunta.y
         ubicacion.z = directorUbicacionApunta.z + apunta.z
     End Sub
 
