@@ -223,7 +223,7 @@ Public Class Config
 
 
         My.Settings.unidad_de_medida = Config.unidad_de_medida
-        My.Settings.minimoSplParaBarras = Config.minimoSplParaColores
+        My.Settings.minimoSplParaBarras = Config.minimoSplParaBarras
         My.Settings.Ancho_de_cuadrilatero = Config.Ancho_de_cuadrilatero
         My.Settings.Ancho_de_cuadrilatero_HD = Config.Ancho_de_cuadrilatero_HD
         My.Settings.audienciasColoreadas = Config.audienciasColoreadas
