@@ -198,13 +198,13 @@ Public Class Contenedor_opengl2
         Dim v() As Double
         ReDim v(5)
 
-        ' A slot counts as empty when the x or z of its saved location is zero. For example, a
-        ' location of (0, 5, 3) gives 0, so the slot is shown as "Not used".
-        v(1) = ubicacionMemoria1.x * ubicacionMemoria1.z * ubicacionMemoria1.z
-        v(2) = ubicacionMemoria2.x * ubicacionMemoria2.z * ubicacionMemoria2.z
-        v(3) = ubicacionMemoria3.x * ubicacionMemoria3.z * ubicacionMemoria3.z
-        v(4) = ubicacionMemoria4.x * ubicacionMemoria4.z * ubicacionMemoria4.z
-        v(5) = ubicacionMemoria5.x * ubicacionMemoria5.z * ubicacionMemoria5.z
+        ' A slot counts as empty when the x and y of its saved location are both zero. For example, a
+        ' location of (0, 0, 3) gives 0, so the slot is shown as "Not used".
+        v(1) = Math.Abs(ubicacionMemoria1.x) + Math.Abs(ubicacionMemoria1.y)
+        v(2) = Math.Abs(ubicacionMemoria2.x) + Math.Abs(ubicacionMemoria2.y)
+        v(3) = Math.Abs(ubicacionMemoria3.x) + Math.Abs(ubicacionMemoria3.y)
+        v(4) = Math.Abs(ubicacionMemoria4.x) + Math.Abs(ubicacionMemoria4.y)
+        v(5) = Math.Abs(ubicacionMemoria5.x) + Math.Abs(ubicacionMemoria5.y)
 
 
         If v(1) = 0 Then
@@ -415,9 +415,9 @@ Public Class Contenedor_opengl2
         saveImage.FileName = ""
         saveImage.RestoreDirectory = True
         If saveImage.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            theImage.Save(saveImage.FileName)
-            theImage.Dispose()
+            theImage.Save(saveImage.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
         End If
+        theImage.Dispose()
 
     End Sub
     Public Function capturaOpenGl()
@@ -435,6 +435,7 @@ Public Class Contenedor_opengl2
         Dim myGraphic As Graphics = Graphics.FromImage(myBitMap)
 
         myGraphic.CopyFromScreen(miPunto.X, miPunto.Y, 0, 0, miTamano)
+        myGraphic.Dispose()
 
         Return myBitMap
     End Function
