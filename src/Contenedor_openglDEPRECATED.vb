@@ -129,6 +129,11 @@ Public Class Contenedor_openglDEPRECATED
 
         ' Any view choice first leaves the audience, measuring or point mode, so the mode button
         ' highlights are cleared along with it.
+        If soundfield.getModoDeTrabajo <> SoundField_Open_Gl.MODO_NORMAL Then
+            Dim formularioPadre As Form = Me.Parent
+            formularioPadre.MaximumSize = New Size(3000, 3000)
+            formularioPadre.MinimumSize = New Size(200, 200)
+        End If
         soundfield.setModoDeTrabajo(SoundField_Open_Gl.MODO_NORMAL)
         resetColoresForegroundModos()
 
@@ -196,13 +201,13 @@ Public Class Contenedor_openglDEPRECATED
         ComboBox3.Items.Add("Side")
         ComboBox3.Items.Add("Front")
         Dim memorial(5) As Double
-        ' A slot counts as empty when x*z*z is 0, that is, when x or z is 0. For example, x=0 and
-        ' z=5 give 0, which shows "Not used".
-        memorial(1) = CamaraDeVideo.ubicacionMemoria1.x * CamaraDeVideo.ubicacionMemoria1.z * CamaraDeVideo.ubicacionMemoria1.z
-        memorial(2) = CamaraDeVideo.ubicacionMemoria2.x * CamaraDeVideo.ubicacionMemoria2.z * CamaraDeVideo.ubicacionMemoria2.z
-        memorial(3) = CamaraDeVideo.ubicacionMemoria3.x * CamaraDeVideo.ubicacionMemoria3.z * CamaraDeVideo.ubicacionMemoria3.z
-        memorial(4) = CamaraDeVideo.ubicacionMemoria4.x * CamaraDeVideo.ubicacionMemoria4.z * CamaraDeVideo.ubicacionMemoria4.z
-        memorial(5) = CamaraDeVideo.ubicacionMemoria5.x * CamaraDeVideo.ubicacionMemoria5.z * CamaraDeVideo.ubicacionMemoria5.z
+        ' A slot counts as empty when the x and y of its saved location are both zero, as
+        ' loadMemoriaZoom takes it. For example, (0, 0, 3) gives 0, which shows "Not used".
+        memorial(1) = Math.Abs(CamaraDeVideo.ubicacionMemoria1.x) + Math.Abs(CamaraDeVideo.ubicacionMemoria1.y)
+        memorial(2) = Math.Abs(CamaraDeVideo.ubicacionMemoria2.x) + Math.Abs(CamaraDeVideo.ubicacionMemoria2.y)
+        memorial(3) = Math.Abs(CamaraDeVideo.ubicacionMemoria3.x) + Math.Abs(CamaraDeVideo.ubicacionMemoria3.y)
+        memorial(4) = Math.Abs(CamaraDeVideo.ubicacionMemoria4.x) + Math.Abs(CamaraDeVideo.ubicacionMemoria4.y)
+        memorial(5) = Math.Abs(CamaraDeVideo.ubicacionMemoria5.x) + Math.Abs(CamaraDeVideo.ubicacionMemoria5.y)
         If memorial(1) = 0 Then
             ComboBox3.Items.Add("Not used")
         Else
@@ -433,9 +438,10 @@ Public Class Contenedor_openglDEPRECATED
         dialog.RestoreDirectory = True
 
         If dialog.ShowDialog() = DialogResult.OK Then
-            bm.Save(dialog.FileName)
-            bm.Dispose()
+            bm.Save(dialog.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
         End If
+        bm.Dispose()
+        dialog.Dispose()
 
 
     End Sub
@@ -449,6 +455,7 @@ Public Class Contenedor_openglDEPRECATED
         ' or hold its own copy, before it returns.
         datosReporte.recibeImagen(bm)
         bm.Dispose()
+        g.Dispose()
 
     End Sub
 
