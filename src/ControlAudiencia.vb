@@ -218,7 +218,16 @@ Public Class ControlAudiencia
 
     Private Sub jCopyButton_Click(sender As Object, e As EventArgs) Handles jCopyButton.Click
         indice_de_copy_paste = numero_de_id
-        memoria_audiencia = plano
+        memoria_audiencia = New Superficie_de_audiencia
+        memoria_audiencia.setUbicacion(plano.ubicacion)
+        memoria_audiencia.estado = plano.estado
+        memoria_audiencia.nombre = plano.nombre
+        memoria_audiencia.L = plano.L
+        memoria_audiencia.ancho1 = plano.ancho1
+        memoria_audiencia.ancho2 = plano.ancho2
+        memoria_audiencia.locked_anchos = plano.locked_anchos
+        memoria_audiencia.setAlfa(plano.getAlfa)
+        memoria_audiencia.setRotacion(plano.getRotacion())
     End Sub
 
     Private Sub jPasteButton_Click(sender As Object, e As EventArgs) Handles jPasteButton.Click
@@ -238,7 +247,9 @@ Public Class ControlAudiencia
         plano.locked_anchos = memoria_audiencia.locked_anchos
         plano.setAlfa(memoria_audiencia.getAlfa)
         plano.setRotacion(memoria_audiencia.getRotacion())
+        plano.actualizar_puntos()
         actualizar()
+        variacion_en_sistema()
     End Sub
     ''' <summary>
     ''' Pushes the model into every control with change events suppressed, so no handler writes back
