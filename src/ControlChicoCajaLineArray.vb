@@ -4,7 +4,7 @@ Public Class ControlChicoCajaLineArray
 
     Public Sub actualizar()
         TextBox1.Text = caja.modelo.getName()
-        jAngulo.Text = "pico"
+        jAngulo.Text = caja.forma.inclinacionDeCajaLineArray.ToString(System.Globalization.CultureInfo.InvariantCulture)
     End Sub
 
     Private Sub jAngulo_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles jAngulo.SelectedIndexChanged
