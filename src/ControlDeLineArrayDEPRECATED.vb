@@ -44,7 +44,7 @@ Public Class ControlDeLineArrayDEPRECATED
         jY.Value = lineArray.ubicacion.y / unidad_de_medida
         jZ.Value = lineArray.ubicacion.z / unidad_de_medida
         jInclinacion.Value = lineArray.inclinacionBumper
-        jRotacion.Value = lineArray.rotacionBumper
+        jRotacion.Value = -lineArray.rotacionBumper
         If lineArray.numeroDeCajas < lineArray.numeroMaximoDeCajas Then
             For i = lineArray.numeroDeCajas + 1 To lineArray.numeroMaximoDeCajas
                 controlChico(i).Visible = False
