@@ -24,9 +24,8 @@ Public Class ControlDeTodosLosMicrofonos
 
         Dim c As Control_Microfono
 
-        ' Always places entries 1 to 10 whatever numeroDeMics is, so those ten must have been
-        ' created above.
-        For n = 1 To 10
+        ' Places entries 1 to numeroDeMics, the same ones created above.
+        For n = 1 To project.numeroDeMics
             c = c_mic(n)
             c.Visible = True
 
