@@ -9,8 +9,8 @@ Public Class ControlLayer_
     Public Sub actualizar()
         Dim controlesDeshabilitados_estado_anterior As Boolean
         controlesDeshabilitados_estado_anterior = controles_deshabilitados
-        ' Set so jNombre_TextChanged ignores the text written below instead of pushing it back to
-        ' the layer.
+        ' Set so jNombre_TextChanged and jIsOn_CheckedChanged ignore the values written below instead
+        ' of pushing them back to the layer.
         controles_deshabilitados = True
 
         jNombre.Text = layer.getNombre
@@ -26,6 +26,7 @@ Public Class ControlLayer_
     End Sub
 
     Private Sub jIsOn_CheckedChanged(sender As Object, e As EventArgs) Handles jEstado.CheckedChanged
+        If controles_deshabilitados = True Then Exit Sub
         Dim ison As Boolean
         ison = jEstado.Checked
         layer.setOn(ison)
