@@ -123,15 +123,16 @@ Public Class Control_Microfono
     End Sub
 
     Private Sub jColorButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles jColorButton.Click
-        Dim d As New ColorDialog
+        Using d As New ColorDialog
 
-        If d.ShowDialog() = DialogResult.OK Then
-            mic.setColor(d.Color)
-            ' The colour is rebuilt from the microphone's stored components, so the button always
-            ' has full alpha.
-            jColorButton.BackColor = Color.FromArgb(mic.colorR, mic.colorG, mic.colorB)
-            variacion_en_sistema()
-        End If
+            If d.ShowDialog() = DialogResult.OK Then
+                mic.setColor(d.Color)
+                ' The colour is rebuilt from the microphone's stored components, so the button
+                ' always has full alpha.
+                jColorButton.BackColor = Color.FromArgb(mic.colorR, mic.colorG, mic.colorB)
+                variacion_en_sistema()
+            End If
+        End Using
 
     End Sub
 
@@ -144,6 +145,7 @@ Public Class Control_Microfono
 
 
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles jCheckMuestraFRGrabada.CheckedChanged
+        If Config.controles_deshabilitados Then Exit Sub
         mic.flagDebesMostrarFRGrabada = jCheckMuestraFRGrabada.Checked
         variacion_en_sistema()
     End Sub
