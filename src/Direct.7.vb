@@ -394,12 +394,13 @@ Partial Public Class direct
 
            ' The texture is expected in the same folder as the project file. Its path is that
            ' folder plus the stored file name.
-           project.textura.texturePath = ruta.Replace(IO.Path.GetFileName(ruta), "") & project.textura.textureFileName
+           project.textura.texturePath = ruta.Substring(0, ruta.Length - IO.Path.GetFileName(ruta).Length) & project.textura.textureFileName
 
            If IO.File.Exists(project.textura.texturePath) Then
                Dim imagen As New System.Drawing.Bitmap(project.textura.texturePath)
                project.textura.anchoBitmap = imagen.Width
                project.textura.largoBitmap = imagen.Height
+               imagen.Dispose()
 
                project.textura.ubicacion.x = Val(lector.ReadLine())
                project.textura.ubicacion.y = Val(lector.ReadLine())
