@@ -186,7 +186,8 @@ Partial Public Class Models
 
                 ' Faces 3 and 5 are five-point end caps, each indented to a point near the axis on
                 ' the x = 0.109249 side. Triangles 7 and 8 fill that notch on the same planes, and
-                ' face 6 joins the inner point to the top corner along the full length.
+                ' faces 6 and 9 join the inner point to the top and bottom corners along the full
+                ' length.
                 .cara(3).numero_de_vertices = 5
                 .cara(3).vertice(1).x = -0.119351043342885 : .cara(3).vertice(1).y = -0.105247424774792 : .cara(3).vertice(1).z = -0.365125
                 .cara(3).vertice(2).x = 0.109248956657115 : .cara(3).vertice(2).y = -0.105247424774792 : .cara(3).vertice(2).z = -0.365125
@@ -222,6 +223,12 @@ Partial Public Class Models
                 .cara(8).vertice(1).x = 0.109248956657115 : .cara(8).vertice(1).y = -0.105247424774792 : .cara(8).vertice(1).z = 0.346075
                 .cara(8).vertice(2).x = 0.109248956657115 : .cara(8).vertice(2).y = 0.108366575225208 : .cara(8).vertice(2).z = 0.346075
                 .cara(8).vertice(3).x = -0.00115887202370857 : .cara(8).vertice(3).y = 0.00102477757752678 : .cara(8).vertice(3).z = 0.346075
+
+                .cara(9).numero_de_vertices = 4
+                .cara(9).vertice(1).x = 0.109248956657115 : .cara(9).vertice(1).y = -0.105247424774792 : .cara(9).vertice(1).z = -0.365125
+                .cara(9).vertice(2).x = -0.00115887202370886 : .cara(9).vertice(2).y = 0.00102477757752678 : .cara(9).vertice(2).z = -0.365125
+                .cara(9).vertice(3).x = -0.00115887202370857 : .cara(9).vertice(3).y = 0.00102477757752678 : .cara(9).vertice(3).z = 0.346075
+                .cara(9).vertice(4).x = 0.109248956657115 : .cara(9).vertice(4).y = -0.105247424774792 : .cara(9).vertice(4).z = 0.346075
             End With
         End With
     End Sub
