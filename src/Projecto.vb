@@ -39,9 +39,9 @@ Public Class Projecto
 
     Public numeroDeSpeakersCopiados As Integer = 0
     ''' <summary>
-    ''' Holds the ids of copied speakers in slots 1 to 50.
+    ''' Holds the ids of copied speakers from slot 1 upwards.
     ''' </summary>
-    Public idDeSpeakerCopiado(50) As Integer
+    Public idDeSpeakerCopiado(verdadero_maximo_de_speakers) As Integer
 
     Public datos As datosProyecto
     Public numeroMaximoDeLineArrays As Integer = 20
@@ -718,6 +718,7 @@ Public Class Projecto
             speaker(nSpeaker).set_crossover_On(True)
             speaker(nSpeaker).setUseGlobalCrossover(True)
             speaker(nSpeaker).setMute(False)
+            speaker(nSpeaker).setSolo(False)
             speaker(nSpeaker).setPolarity(False)
             speaker(nSpeaker).setLayer(1)
             speaker(nSpeaker).setSelected(False)
@@ -728,6 +729,7 @@ Public Class Projecto
         For nmic As Integer = 1 To Me.numeroDeMics
             mic(nmic).image.setUbicacionXYZ(0, 0, 0)
             mic(nmic).setOn(False)
+            mic(nmic).setSolo(False)
             mic(nmic).setDefaultColor()
 
         Next
@@ -735,6 +737,7 @@ Public Class Projecto
         Me.numeroDePlanos = Me.numero_por_defecto_de_audiencias
         For nPlano As Integer = 1 To Me.numeroDePlanos
             plano(nPlano).setOn(False)
+            plano(nPlano).setSolo(False)
             plano(nPlano).setUbicacionXYZ(0, 0, 0)
             plano(nPlano).setL(20)
             plano(nPlano).setAncho1(20)
