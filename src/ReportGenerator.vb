@@ -129,7 +129,7 @@ Public Class ReportGenerator
     End Function
 
     Private Function addLogoJalmeto(ByVal document As iTextSharp.text.Document)
-        Dim temporalBitmap = Bitmap.FromHbitmap(My.Resources.logobmp.GetHbitmap())
+        Dim temporalBitmap = My.Resources.logobmp
 
         Dim gif As iTextSharp.text.Image = imagenParaPdf(temporalBitmap, System.Drawing.Imaging.ImageFormat.Png)
 
@@ -158,7 +158,7 @@ Public Class ReportGenerator
         document.NewPage()
 
 
-        Dim temporalBitmap = Bitmap.FromHbitmap(My.Resources.texto2_100.GetHbitmap())
+        Dim temporalBitmap = My.Resources.texto2_100
         Dim imagenExtra As iTextSharp.text.Image = imagenParaPdf(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
         imagenExtra.SetAbsolutePosition(100, 600)
         Dim wi = 400
@@ -197,7 +197,7 @@ Public Class ReportGenerator
         document.Add(nl())
         document.Add(pa)
 
-        Dim temporalBitmap = Bitmap.FromHbitmap(My.Resources.ixdezo_imagenInteligibilidad.GetHbitmap())
+        Dim temporalBitmap = My.Resources.ixdezo_imagenInteligibilidad
         Dim imagenExtra As iTextSharp.text.Image = imagenParaPdf(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
         ' The chart is 400 wide from x = 100 to 500, with its lower edge at y = 450. The text
         ' above it has to end before that image's top edge.
@@ -212,7 +212,7 @@ Public Class ReportGenerator
 
 
     Private Function addLogoDirect(ByVal document As iTextSharp.text.Document)
-        Dim temporalBitmapOne = Bitmap.FromHbitmap(My.Resources.Ixdezo_logoParaReporte.GetHbitmap())
+        Dim temporalBitmapOne = My.Resources.Ixdezo_logoParaReporte
 
         Dim gifOne As iTextSharp.text.Image = imagenParaPdf(temporalBitmapOne, System.Drawing.Imaging.ImageFormat.Bmp)
 
@@ -241,13 +241,13 @@ Public Class ReportGenerator
         document.Add(gifOne)
 
 
-        Dim temporalBitmap = Bitmap.FromHbitmap(My.Resources.ixdezo_GALRINIA_logoParaReporte.GetHbitmap())
+        Dim temporalBitmap = My.Resources.ixdezo_GALRINIA_logoParaReporte
         Dim gif As iTextSharp.text.Image = imagenParaPdf(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
 
 
-        Dim alturaOriginal = temporalBitmapOne.Height
+        Dim alturaOriginal = temporalBitmap.Height
         Dim alturaFinal As Double = 100
-        Dim anchuraOriginal = temporalBitmapOne.Width
+        Dim anchuraOriginal = temporalBitmap.Width
         Dim anchuraFinal As Double = 0
         Dim anchuraFinalDeReferencia As Double = 100
 
@@ -653,7 +653,7 @@ Public Class ReportGenerator
         document.Add(pa)
 
 
-        Dim temporalBitmap = Bitmap.FromHbitmap(My.Resources.ixdezo_imagenComportamento.GetHbitmap())
+        Dim temporalBitmap = My.Resources.ixdezo_imagenComportamento
         Dim imagenExtra As iTextSharp.text.Image = imagenParaPdf(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
         ' An image 500 wide at x = 50 spans 50 to 550 of the 612 point page width.
         imagenExtra.SetAbsolutePosition(50, 120)
@@ -694,7 +694,7 @@ Public Class ReportGenerator
         document.Add(nl())
         document.Add(pa)
 
-        Dim temporalBitmap = Bitmap.FromHbitmap(My.Resources.ixdezo_ponderacao2.GetHbitmap())
+        Dim temporalBitmap = My.Resources.ixdezo_ponderacao2
         Dim imagenExtra As iTextSharp.text.Image = imagenParaPdf(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
         imagenExtra.SetAbsolutePosition(100, 500)
         Dim wi = 400
@@ -736,7 +736,7 @@ Public Class ReportGenerator
         document.Add(nl())
 
         document.Add(pa)
-        Dim temporalBitmap = Bitmap.FromHbitmap(My.Resources.ixdezo_tablaPonderacao.GetHbitmap())
+        Dim temporalBitmap = My.Resources.ixdezo_tablaPonderacao
         Dim imagenExtra As iTextSharp.text.Image = imagenParaPdf(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
         imagenExtra.SetAbsolutePosition(50, 320)
         Dim wi = 500
@@ -789,7 +789,7 @@ Public Class ReportGenerator
         document.Add(nl())
         document.Add(pa)
 
-        Dim temporalBitmap = Bitmap.FromHbitmap(My.Resources.ixdezo_tablaRuidoTiempo.GetHbitmap())
+        Dim temporalBitmap = My.Resources.ixdezo_tablaRuidoTiempo
         Dim imagenExtra As iTextSharp.text.Image = imagenParaPdf(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
         imagenExtra.SetAbsolutePosition(50, 330)
         Dim wi = 500
@@ -994,7 +994,7 @@ Public Class ReportGenerator
         document.Add(paOne)
 
 
-        Dim temporalBitmap = Bitmap.FromHbitmap(My.Resources.fixacaos.GetHbitmap())
+        Dim temporalBitmap = My.Resources.fixacaos
         Dim imagenExtra As iTextSharp.text.Image = imagenParaPdf(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
         imagenExtra.SetAbsolutePosition(50, 400)
         Dim wi = 500
@@ -1104,7 +1104,7 @@ Public Class ReportGenerator
         document.Add(paOne)
 
 
-        Dim temporalBitmap = Bitmap.FromHbitmap(My.Resources.ixdezo_colocarVigas.GetHbitmap())
+        Dim temporalBitmap = My.Resources.ixdezo_colocarVigas
         Dim imagenExtra As iTextSharp.text.Image = imagenParaPdf(temporalBitmap, System.Drawing.Imaging.ImageFormat.Bmp)
         imagenExtra.SetAbsolutePosition(100, 360)
         Dim wi = 400
@@ -1213,7 +1213,7 @@ Public Class ReportGenerator
                 Else
                     textoPeso = potencia_watts & " w"
                 End If
-                textoPeso = potencia_watts & " W"
+                If potencia_watts <> 0 Then textoPeso = potencia_watts & " W"
 
                 tablaListadoSpeakers.AddCell(New iTextSharp.text.Paragraph(array(index_modelo), font))
                 tablaListadoSpeakers.AddCell(New iTextSharp.text.Paragraph(textoPeso, font))
@@ -1280,9 +1280,9 @@ Public Class ReportGenerator
     End Function
 
     Private Function addInfoLineArrays(ByVal document As iTextSharp.text.Document)
-        ' The page is skipped only when there is exactly one line array and it is off. Otherwise
-        ' the loop below lists every line array, including those that are off.
-        If project.numeroDeLineArrays = 1 And Not project.lineArray(1).isOn() Then Return document
+        ' The page is skipped when there are no line arrays, or when there is exactly one and it
+        ' is off. Otherwise the loop below lists every line array, including those that are off.
+        If project.numeroDeLineArrays = 0 OrElse (project.numeroDeLineArrays = 1 AndAlso Not project.lineArray(1).isOn()) Then Return document
         Dim font As iTextSharp.text.Font
 
         Dim pTitulos As iTextSharp.text.Paragraph = New iTextSharp.text.Paragraph
@@ -1780,6 +1780,10 @@ Public Class ReportGenerator
         numeroDeImagen = jNumeroDeImagen.Value
         datosReporte.borraImagen(numeroDeImagen)
         actualizaImagesForReport()
+        If datosReporte.numeroDeImagenes = 0 Then
+            PictureBox1.Image = Nothing
+            jComentario.Text = ""
+        End If
     End Sub
     ''' <summary>
     ''' The served iTextSharp takes images as encoded bytes, so the picture is encoded first.
