@@ -78,7 +78,10 @@ Public Class SideView
         g2d = dibuja_rejillas(g2d)
         g2d = Me.dibujaLineArray(g2d)
 
+        Dim imagenAnterior As Image = PictureBox1.Image
         PictureBox1.Image = image 'Esto hace que se dibuje en la caja este
+        If imagenAnterior IsNot Nothing Then imagenAnterior.Dispose()
+        g2d.Dispose()
 
 
     End Sub
@@ -106,6 +109,8 @@ Public Class SideView
             g2d.DrawString(letraAImprimir, Font, brushLetras, 10, y - 7)
             g2d.DrawLine(lapizRejillas, 50, y, PictureBox1.Width, y)
         Next
+        Font.Dispose()
+        sFormat.Dispose()
         Return g2d
     End Function
 
@@ -513,6 +518,7 @@ Public Class SideView
             imaginario = 0
         Next j
         '################################################################
+        spl_final_linear = acumulador_suma_spl
 
         If conFase Then
             spl_final = 20 * Math.Log10(spl_final_linear)
