@@ -528,8 +528,9 @@ Partial Public Class SoundField_Open_Gl
                             p_de_interseccion.x = p_de_interseccion.x / (project.plano(nplano).A * punto_matematico.y + project.plano(nplano).B * punto_matematico.x + project.plano(nplano).C * punto_matematico.z)
 
                             'etapa 2
-                            p_de_interseccion.y = punto_matematico.y * (p_de_interseccion.x - project.speaker(npar).forma.ubicacion.x) / punto_matematico.x + project.speaker(npar).forma.ubicacion.y
-                            p_de_interseccion.z = punto_matematico.z * (p_de_interseccion.x - project.speaker(npar).forma.ubicacion.x) / punto_matematico.x + project.speaker(npar).forma.ubicacion.z
+                            Dim t_linea As Double = -(project.plano(nplano).B * project.speaker(npar).forma.ubicacion.x + project.plano(nplano).A * project.speaker(npar).forma.ubicacion.y + project.plano(nplano).C * project.speaker(npar).forma.ubicacion.z + project.plano(nplano).D) / (project.plano(nplano).A * punto_matematico.y + project.plano(nplano).B * punto_matematico.x + project.plano(nplano).C * punto_matematico.z)
+                            p_de_interseccion.y = punto_matematico.y * t_linea + project.speaker(npar).forma.ubicacion.y
+                            p_de_interseccion.z = punto_matematico.z * t_linea + project.speaker(npar).forma.ubicacion.z
                         End If
                         If project.plano(nplano).autorizado And project.plano(nplano).pertenece(p_de_interseccion) Then
                             ' Together these two tests keep only crossings that lie between the
