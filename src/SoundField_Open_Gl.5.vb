@@ -511,9 +511,11 @@ Partial Public Class SoundField_Open_Gl
     End Sub
 
     'FONT
+    Private fuenteTexto As QuickFont.QFont
     Public Sub DrawText()
         QuickFont.QFont.InvalidateViewport()
-        Dim f As New QuickFont.QFont("Fonts/arial.ttf", 10)
+        If fuenteTexto Is Nothing Then fuenteTexto = New QuickFont.QFont("Fonts/arial.ttf", 10)
+        Dim f As QuickFont.QFont = fuenteTexto
         Dim v2 As OpenTK.Vector2
         Dim v3 As New OpenTK.Vector3(-50, 0, -50)
         v2 = Util.WorldToScreen(v3)
