@@ -91,6 +91,9 @@ Partial Public Class SoundField_Open_Gl
 
         GL.Disable(EnableCap.Texture2D)
 
+        qf.Dispose()
+        font.Dispose()
+
     End Sub
 
     Private Sub dibuja_escala_de_colores()
@@ -114,7 +117,7 @@ Partial Public Class SoundField_Open_Gl
         GL.DepthMask(False)
         GL.LineWidth(1.0F)
 
-        GL.Begin(PrimitiveType.LineLoop)
+        GL.Begin(PrimitiveType.Lines)
 
         bottom = 0
         length = Me.Height
@@ -163,6 +166,8 @@ Partial Public Class SoundField_Open_Gl
 
         GL.PopMatrix()
         qf.End()
+        qf.Dispose()
+        font.Dispose()
         ' After text drawing disables Texture2D, a locally loaded project texture is loaded again
         ' from its path.
         If (texturaCargadaLocalmente) Then
@@ -193,6 +198,9 @@ Partial Public Class SoundField_Open_Gl
             Return
         End If
 
+        ' GL calls go to whichever context is current. Making this control's context current first
+        ' keeps them in this panel.
+        MakeCurrent()
         ' Init and SetupView run only on the first paint after loading. Later size changes go
         ' through OnResize.
         If UnaVez = False Then
@@ -200,9 +208,6 @@ Partial Public Class SoundField_Open_Gl
             SetupView()
             UnaVez = True
         End If
-        ' GL calls go to whichever context is current. Making this control's context current first
-        ' keeps them in this panel.
-        MakeCurrent()
         ' Bueno obviamente este setup este si que no lo puedo hacer en el mouseMove
         ' esto tiene que ir aca por siempre.
         GL.Clear(ClearBufferMask.ColorBufferBit)

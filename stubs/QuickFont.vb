@@ -1,8 +1,8 @@
 ' Stand-in for the QuickFont library (QFont), which no package registry here serves.
 ' It is written from its callers in src/SoundField_Open_Gl*.vb and holds only what they use:
 '   New QFont(System.Drawing.Font), New QFont(fontFile, size), the Shared Begin, End and
-'   InvalidateViewport (also called through an instance), Print(text), Measure(text) and
-'   Options.Colour.
+'   InvalidateViewport (also called through an instance), Print(text), Measure(text),
+'   Options.Colour and Dispose.
 ' How the callers use it: Begin sets window-pixel coordinates (origin at the top-left corner,
 ' y growing downward, one unit per pixel of the current viewport); the caller then moves to the
 ' text position with GL.Translate(x, y, 0) and calls Print; End puts both matrices back.
@@ -14,10 +14,13 @@ Imports OpenTK.Graphics.OpenGL
 Namespace Global.QuickFont
 
     Public Class QFont
+        Implements System.IDisposable
 
         Private fuente As System.Drawing.Font
         ' Keeps the families of a font loaded from a file alive as long as the font is used.
         Private coleccionPrivada As System.Drawing.Text.PrivateFontCollection
+        ' True when New(fileName, size) made the font, so Dispose releases it.
+        Private fuenteEsPropia As Boolean
 
         Public Options As New QFontOptions
 
@@ -30,6 +33,7 @@ Namespace Global.QuickFont
         ''' GDI font of the same size is used instead, so text is still drawn.
         ''' </summary>
         Public Sub New(ByVal fileName As String, ByVal size As Single)
+            fuenteEsPropia = True
             Try
                 If System.IO.File.Exists(fileName) Then
                     coleccionPrivada = New System.Drawing.Text.PrivateFontCollection
@@ -164,6 +168,15 @@ Namespace Global.QuickFont
 
             GL.PopAttrib()
             GL.DeleteTexture(textura)
+        End Sub
+
+        ''' <summary>
+        ''' Print deletes its texture itself, so only a font made from a file name is released
+        ''' here, with its collection. A font handed to New stays its caller's.
+        ''' </summary>
+        Public Sub Dispose() Implements System.IDisposable.Dispose
+            If fuenteEsPropia Then fuente.Dispose()
+            If coleccionPrivada IsNot Nothing Then coleccionPrivada.Dispose()
         End Sub
 
     End Class
