@@ -247,6 +247,8 @@ Partial Public Class SoundField_Open_Gl
 
         QFont.End()
         GL.Enable(EnableCap.Blend)
+        q.Dispose()
+        f.Dispose()
 
         ' Texture2D was disabled above, so a locally loaded project texture is reloaded.
         If texturaCargadaLocalmente = True Then
@@ -315,6 +317,8 @@ Partial Public Class SoundField_Open_Gl
         GL.MatrixMode(MatrixMode.Modelview)
 
         GL.Enable(EnableCap.Blend)
+        q.Dispose()
+        f.Dispose()
         If texturaCargadaLocalmente = True Then
             Me.cargar_textura_de_file(project.textura.texturePath)
         End If
@@ -642,6 +646,8 @@ Partial Public Class SoundField_Open_Gl
         End If
     End Sub
     Private Sub mouse_doubleClic_MODO_SELECCIONA_SPEAKER(ByVal e As System.Windows.Forms.MouseEventArgs)
+        ' 0 means no speaker is nearest; speaker indexes run from 1.
+        If nDeSpeakerMasCercanoSeleccionando = 0 Then Exit Sub
 
         ' The previous flag value is saved here and restored at the end, so controls are marked
         ' disabled only while the floating editor is built.
