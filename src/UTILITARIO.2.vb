@@ -403,33 +403,34 @@ Partial Public Class UTILITARIO
         Dim MyDialog As New OpenFileDialog
         Dim sistema_actual As Projecto
         If MyDialog.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
-        Dim entrada As New IO.StreamReader(MyDialog.OpenFile())
-        sistema_actual = project
-        For i = 1 To 20
-            ' Y is read before X, and its sign is flipped. Each speaker's points are recomputed
-            ' only after all five of its values are set.
-            sistema_actual.speaker(i).forma.setUbicacion_Y(-Val(entrada.ReadLine))
-            sistema_actual.speaker(i).forma.setUbicacion_X(Val(entrada.ReadLine))
-            sistema_actual.speaker(i).forma.setUbicacion_Z(Val(entrada.ReadLine))
-            sistema_actual.speaker(i).forma.setRotacion_z(Val(entrada.ReadLine))
-            ' The text is negated before Val here. A line that is not a number therefore raises a
-            ' cast error instead of reading as 0.
-            sistema_actual.speaker(i).forma.setRotacion_y(Val(-entrada.ReadLine))
-            sistema_actual.speaker(i).forma.actualizar_puntos()
-        Next
-        For i = 1 To 20
-            ' Plane Y is likewise read first with its sign flipped, and the points are recomputed
-            ' after all eight values are set.
-            sistema_actual.plano(i).setUbicacion_Y(-Val(entrada.ReadLine))
-            sistema_actual.plano(i).setUbicacion_X(Val(entrada.ReadLine))
-            sistema_actual.plano(i).setUbicacion_Z(Val(entrada.ReadLine))
-            sistema_actual.plano(i).setL(Val(entrada.ReadLine))
-            sistema_actual.plano(i).setAlfa(Val(entrada.ReadLine))
-            sistema_actual.plano(i).setRotacion(Val(entrada.ReadLine))
-            sistema_actual.plano(i).setAncho1(Val(entrada.ReadLine))
-            sistema_actual.plano(i).setAncho2(Val(entrada.ReadLine))
-            sistema_actual.plano(i).actualizar_puntos()
-        Next
+        Using entrada As New IO.StreamReader(MyDialog.OpenFile())
+            sistema_actual = project
+            For i = 1 To 20
+                ' Y is read before X, and its sign is flipped. Each speaker's points are recomputed
+                ' only after all five of its values are set.
+                sistema_actual.speaker(i).forma.setUbicacion_Y(-Val(entrada.ReadLine))
+                sistema_actual.speaker(i).forma.setUbicacion_X(Val(entrada.ReadLine))
+                sistema_actual.speaker(i).forma.setUbicacion_Z(Val(entrada.ReadLine))
+                sistema_actual.speaker(i).forma.setRotacion_z(Val(entrada.ReadLine))
+                ' The text is negated before Val here. A line that is not a number therefore raises a
+                ' cast error instead of reading as 0.
+                sistema_actual.speaker(i).forma.setRotacion_y(Val(-entrada.ReadLine))
+                sistema_actual.speaker(i).forma.actualizar_puntos()
+            Next
+            For i = 1 To 20
+                ' Plane Y is likewise read first with its sign flipped, and the points are recomputed
+                ' after all eight values are set.
+                sistema_actual.plano(i).setUbicacion_Y(-Val(entrada.ReadLine))
+                sistema_actual.plano(i).setUbicacion_X(Val(entrada.ReadLine))
+                sistema_actual.plano(i).setUbicacion_Z(Val(entrada.ReadLine))
+                sistema_actual.plano(i).setL(Val(entrada.ReadLine))
+                sistema_actual.plano(i).setAlfa(Val(entrada.ReadLine))
+                sistema_actual.plano(i).setRotacion(Val(entrada.ReadLine))
+                sistema_actual.plano(i).setAncho1(Val(entrada.ReadLine))
+                sistema_actual.plano(i).setAncho2(Val(entrada.ReadLine))
+                sistema_actual.plano(i).actualizar_puntos()
+            Next
+        End Using
         ' The controls are refreshed from the loaded positions before the system is recalculated.
         actualiza_controles()
         variacion_en_sistema()
