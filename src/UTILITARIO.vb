@@ -47,7 +47,7 @@ Partial Public Class UTILITARIO
         Next modelo
 
         Dim escribeSalvaCaja As New SaveFileDialog
-        escribeSalvaCaja.ShowDialog()
+        If escribeSalvaCaja.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         Dim escribe As New StreamWriter(escribeSalvaCaja.OpenFile())
         escribe.Write(cadena)
         escribe.Close()
@@ -132,8 +132,12 @@ Partial Public Class UTILITARIO
             ' clipped, and the rest stays gray.
             dibujante.DrawLine(boli, i, 0, i, PictureBox1.Height)
         Next
+        boli.Dispose()
+        dibujante.Dispose()
 
+        Dim imagenAnterior As Image = PictureBox1.Image
         PictureBox1.Image = dibujoLinea
+        If imagenAnterior IsNot Nothing Then imagenAnterior.Dispose()
     End Sub
 
     Private Sub NumericUpDown1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown1.ValueChanged
@@ -154,8 +158,12 @@ Partial Public Class UTILITARIO
             End If
 
         Next
+        boli.Dispose()
+        dibujante.Dispose()
 
+        Dim imagenAnterior As Image = PictureBox1.Image
         PictureBox1.Image = dibujoLinea
+        If imagenAnterior IsNot Nothing Then imagenAnterior.Dispose()
     End Sub
 
     Private Sub NumericUpDown2_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown2.ValueChanged
@@ -173,8 +181,12 @@ Partial Public Class UTILITARIO
             boli.Color = Colores_de_spl.color_spl(i)
             dibujante.DrawLine(boli, i, 0, i, PictureBox1.Height)
         Next
+        boli.Dispose()
+        dibujante.Dispose()
 
+        Dim imagenAnterior As Image = PictureBox1.Image
         PictureBox1.Image = dibujoLinea
+        If imagenAnterior IsNot Nothing Then imagenAnterior.Dispose()
     End Sub
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
@@ -190,8 +202,12 @@ Partial Public Class UTILITARIO
             boli.Color = Colores_de_spl.color_spl2(i)
             dibujante.DrawLine(boli, i, 0, i, PictureBox1.Height)
         Next
+        boli.Dispose()
+        dibujante.Dispose()
 
+        Dim imagenAnterior As Image = PictureBox1.Image
         PictureBox1.Image = dibujoLinea
+        If imagenAnterior IsNot Nothing Then imagenAnterior.Dispose()
     End Sub
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         CreadorPatronIdeal("hola")
@@ -307,7 +323,7 @@ Partial Public Class UTILITARIO
 
     Private Sub exportaCaja1EnFormatoCompleto()
         Dim dialogoSalvar As New SaveFileDialog
-        dialogoSalvar.ShowDialog()
+        If dialogoSalvar.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         Dim escribe As New StreamWriter(dialogoSalvar.OpenFile())
         Dim modeloCaja As Model
         modeloCaja = direct.project.speaker(1).getModel
@@ -366,7 +382,7 @@ Partial Public Class UTILITARIO
         Me.info_3_model_name.Text = "Contoso Audio- " & direct.project.speaker(1).modelo.getName
 
         Dim dialogoSalvar As New SaveFileDialog
-        dialogoSalvar.ShowDialog()
+        If dialogoSalvar.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         Dim escribe As New StreamWriter(dialogoSalvar.OpenFile())
 
         ' Layout: 1, 31, the 83731 pattern values, "True", 31 zeros, 31 reductions, then the seven
@@ -419,7 +435,7 @@ Partial Public Class UTILITARIO
         frecuenciaMayor = Constantes.get_numero_de_frecuencia_iso(16000)
 
         Dim dialogoSalvar As New SaveFileDialog
-        dialogoSalvar.ShowDialog()
+        If dialogoSalvar.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         Dim escribe As New StreamWriter(dialogoSalvar.OpenFile())
         escribe.Write(Me.TextBox9.Text + vbCrLf)
 
