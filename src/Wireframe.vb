@@ -182,7 +182,7 @@
             For i2 = 1 To cara(i).numero_de_vertices
                 ' Net shift is y - (largest + smallest) / 2; e.g. y from 0 to 0.8 moves down 0.4
                 ' to span -0.4 to 0.4.
-                cara(i).vertice(i2).y = cara(i).vertice(i2).y - y_min + y_max + (y_min - y_max) / 2
+                cara(i).vertice(i2).y = cara(i).vertice(i2).y - (y_min + y_max) / 2
 
             Next
         Next
@@ -213,7 +213,7 @@
         For i = 1 To numero_de_caras
 
             For i2 = 1 To cara(i).numero_de_vertices
-                cara(i).vertice(i2).z = cara(i).vertice(i2).z - (z_min - z_max) / 2
+                cara(i).vertice(i2).z = cara(i).vertice(i2).z - (z_min + z_max) / 2
             Next
         Next
     End Sub
