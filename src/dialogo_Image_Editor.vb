@@ -124,6 +124,10 @@ Public Class dialogo_Image_Editor
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Dim medidaMedida As Double = CDbl(NumericUpDown1.Value) * Config.unidad_de_medida
         Dim medidaDeseada As Double = CDbl(NumericUpDown2.Value) * Config.unidad_de_medida
+        If medidaMedida = 0 Or medidaDeseada = 0 Then
+            MsgBox("Error. Distance can`t be 0")
+            Exit Sub
+        End If
 
         ' The width is scaled by the desired/measured ratio. For example, width 10, measured 2 and
         ' desired 4 give 20.
@@ -176,7 +180,7 @@ Public Class dialogo_Image_Editor
     End Sub
     Private Sub NumericUpDown2_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown2.ValueChanged
 
-        ' This only warns and does not reject the zero.
+        ' This only warns; Button5 refuses the zero.
         If NumericUpDown2.Value = 0 Then
             MsgBox("Error. Distance can`t be 0")
         End If
