@@ -225,19 +225,22 @@ Partial Public Class direct
 
 
             Dim objReader As New System.IO.StreamReader(arguments(1))
-            Dim linea As String
+            Try
+                Dim linea As String
 
 
-            ' The first line is read here and passed on separately, so
-            ' abreProyectoDirect_DecideVersion receives a reader already positioned at the second
-            ' line.
-            linea = objReader.ReadLine
+                ' The first line is read here and passed on separately, so
+                ' abreProyectoDirect_DecideVersion receives a reader already positioned at the
+                ' second line.
+                linea = objReader.ReadLine
 
 
-            abreProyectoDirect_DecideVersion(linea, objReader, arguments(1))
+                abreProyectoDirect_DecideVersion(If(linea, ""), objReader, arguments(1))
 
-            objReader.Close()
-            objReader.Dispose()
+            Finally
+                objReader.Close()
+                objReader.Dispose()
+            End Try
         End If
 
 
