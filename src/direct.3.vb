@@ -440,6 +440,7 @@ Partial Public Class direct
             lector.ReadLine()
             ' The line section uses the same layout and cap as importaSketchup_v1.
             Dim number_of_lines As Integer = Val(lector.ReadLine())
+            Dim total_lines As Integer = number_of_lines
             Dim flag As Boolean = False
             If number_of_lines >= 800000 Then
                 number_of_lines = 800000
@@ -456,6 +457,14 @@ Partial Public Class direct
                 .linea(a).vertice2.y = Val(lector.ReadLine())
                 .linea(a).vertice2.z = Val(lector.ReadLine())
                 .linea(a).layer = lector.ReadLine()
+            Next
+
+            ' Lines past the cap are read and discarded, seven per record, so the mesh that
+            ' follows starts at the right place.
+            For s As Integer = number_of_lines + 1 To total_lines
+                For k As Integer = 1 To 7
+                    lector.ReadLine()
+                Next
             Next
 
             .actualizarPuntos()
@@ -499,12 +508,13 @@ Partial Public Class direct
         Dim lector As New StreamReader(path)
         ' The first line picks the format. JALMETO_SKETCHUP_100 carries lines only, and
         ' DIRECTFM100 carries lines followed by a mesh. The match is exact and case-sensitive.
-        Dim version_sketchup As String = lector.ReadLine
+        Dim version_sketchup As String = If(lector.ReadLine, "")
         If version_sketchup.Equals("JALMETO_SKETCHUP_100") Then
             importaSketchup_v1(lector)
         ElseIf version_sketchup.Equals("DIRECTFM100") Then
             importaSketchup_v2(lector)
         Else : MsgBox("File corrupt or not valid")
+            lector.Close()
             Exit Sub
         End If
         ' Runs only after one of the two importers has filled the drawing.
