@@ -11,9 +11,13 @@ Partial Public Class direct
 
         ' Create an instance of StreamReader to read from a file.
         lector = New System.IO.StreamReader(AbreProyectoDirect.OpenFile())
-        ' The first line is the format tag, and it selects the reader.
-        Dim version_guardado As String = lector.ReadLine
-        abreProyectoDirect_DecideVersion(version_guardado, lector, AbreProyectoDirect.FileName)
+        Try
+            ' The first line is the format tag, and it selects the reader.
+            Dim version_guardado As String = lector.ReadLine
+            abreProyectoDirect_DecideVersion(If(version_guardado, ""), lector, AbreProyectoDirect.FileName)
+        Finally
+            lector.Close()
+        End Try
     End Sub
     Private Sub abreProyectoDirect_DecideVersion(version_guardado As String, srlector As System.IO.StreamReader, ruta As String)
         ' Tags are compared exactly, including case. An unrecognised tag only shows a message and
