@@ -344,7 +344,7 @@ Partial Public Class direct
         If project.textura.texturaIsCargada Then
 
             project.textura.textureFileName = lector.ReadLine
-            project.textura.texturePath = ruta.Replace(IO.Path.GetFileName(ruta), "") + project.textura.textureFileName
+            project.textura.texturePath = ruta.Substring(0, ruta.Length - IO.Path.GetFileName(ruta).Length) + project.textura.textureFileName
 
             'No hace falta cargar la textura cuando se abre el proyecto, porque ya lo hace la clase al inciar texture_adicional
             If (System.IO.File.Exists(project.textura.texturePath) = True) Then
@@ -354,6 +354,7 @@ Partial Public Class direct
 
                 project.textura.anchoBitmap = new_bitmap.Width
                 project.textura.largoBitmap = new_bitmap.Height
+                new_bitmap.Dispose()
 
                 project.textura.ubicacion.x = Val(lector.ReadLine)
                 project.textura.ubicacion.y = Val(lector.ReadLine)
