@@ -329,12 +329,13 @@ Partial Public Class direct
 
             project.textura.textureFileName = lector.ReadLine
 
-            project.textura.texturePath = ruta.Replace(IO.Path.GetFileName(ruta), "") + project.textura.textureFileName
+            project.textura.texturePath = ruta.Substring(0, ruta.Length - IO.Path.GetFileName(ruta).Length) + project.textura.textureFileName
 
             If IO.File.Exists(project.textura.texturePath) = True Then
-                Dim imagen_image As New Bitmap(project.textura.texturePath)
-                project.textura.anchoBitmap = imagen_image.Width
-                project.textura.largoBitmap = imagen_image.Height
+                Using imagen_image As New Bitmap(project.textura.texturePath)
+                    project.textura.anchoBitmap = imagen_image.Width
+                    project.textura.largoBitmap = imagen_image.Height
+                End Using
                 project.textura.ubicacion.x = Val(lector.ReadLine)
                 project.textura.ubicacion.y = Val(lector.ReadLine)
                 project.textura.ubicacion.z = Val(lector.ReadLine)
