@@ -28,7 +28,7 @@ Public Class visor_de_respuesta_de_frecuencia
     ''' first.
     ''' </summary>
     Public Sub recibe_inicializacion(ByRef project_ As Projecto)
-        project = direct.project 'solo para probar
+        project = project_
     End Sub
 
 
@@ -130,6 +130,7 @@ Public Class visor_de_respuesta_de_frecuencia
 
 
     Public Sub dibuja_respuesta()
+        If Width <= 0 OrElse Height <= 0 Then Exit Sub
         ' The size is updated before drawing so every mapping uses the current canvas.
         vision.ancho_de_canvas = Width
         vision.alto_de_canvas = Height
@@ -144,8 +145,11 @@ Public Class visor_de_respuesta_de_frecuencia
 
         ' The grid is drawn after the curves so the shaded strips and labels stay on top.
         g = dibuja_rejillas(g)
+        g.Dispose()
 
+        Dim imagen_anterior As Drawing.Image = Image
         Image = pic
+        If imagen_anterior IsNot Nothing Then imagen_anterior.Dispose()
     End Sub
 
     Private Function dibuja_rejillas(ByVal g2d As Graphics) As Object
@@ -191,6 +195,10 @@ Public Class visor_de_respuesta_de_frecuencia
         For a = 50 To vision.ancho_de_canvas Step 50
             g2d.DrawLine(pen_rejilla, a, vision.alto_de_canvas - 30, a, 0)
         Next
+
+        pen_rejilla.Dispose()
+        font.Dispose()
+        relleno.Dispose()
 
         Return g2d
     End Function
