@@ -40,7 +40,7 @@ Public Class ControlDeLineArray_horizontal
         Me.jY.Value = lineArray.ubicacion.y / Config.unidad_de_medida
         Me.jZ.Value = lineArray.ubicacion.z / Config.unidad_de_medida
         Me.jInclinacion.Value = lineArray.inclinacionBumper
-        Me.jRotacion.Value = lineArray.rotacionBumper
+        Me.jRotacion.Value = -lineArray.rotacionBumper
 
 
         ' Rows beyond the current box count are hidden, and only rows 1..numeroDeCajas are shown
