@@ -300,11 +300,12 @@ Partial Public Class direct
         End If
         If project.textura.texturaIsCargada Then
             project.textura.textureFileName = lector.ReadLine
-            project.textura.texturePath = ruta.Replace(System.IO.Path.GetFileName(ruta), "") & project.textura.textureFileName
+            project.textura.texturePath = ruta.Substring(0, ruta.Length - System.IO.Path.GetFileName(ruta).Length) & project.textura.textureFileName
             If System.IO.File.Exists(project.textura.texturePath) Then
                 Dim img As New System.Drawing.Bitmap(project.textura.texturePath)
                 project.textura.anchoBitmap = img.Width
                 project.textura.largoBitmap = img.Height
+                img.Dispose()
                 project.textura.ubicacion.x = Val(lector.ReadLine)
                 project.textura.ubicacion.y = Val(lector.ReadLine)
                 project.textura.ubicacion.z = Val(lector.ReadLine)
