@@ -144,8 +144,17 @@ Public Class LineArrayYDialogosTests
                  FuncionesGlobales.muestraDoToSelected()
                  Dim d = QUARANEX.My.MyProject.Forms.Dialogo_doToSelected
                  Assert.Equal(acceso.project.numeroDeLayers, d.jLayers.Items.Count)
-                 d.Close()
-                 Reposa()
+                 ' Copy takes every selected speaker, more than fifty among them.
+                 acceso.project.selectAllSpeakers(True)
+                 Try
+                     d.Button7.PerformClick()
+                     Assert.Equal(acceso.project.numeroDeSpeakers, acceso.project.numeroDeSpeakersCopiados)
+                 Finally
+                     acceso.project.selectAllSpeakers(False)
+                     acceso.project.numeroDeSpeakersCopiados = 0
+                     d.Close()
+                     Reposa()
+                 End Try
              End Sub)
     End Sub
 

@@ -123,9 +123,11 @@ Public Class ProyectoArchivoTests
                  f.project.crearNuevoLineArray()
                  Controles.c_linearray_inicial.lineArray = f.project.lineArray(2)
                  f.project.getCrossover.setFreq_de_corte(150)
+                 f.project.speaker(1).setSolo(True)
                  Nuevo(f)
                  Assert.Same(f.project.lineArray(1), Controles.c_linearray_inicial.lineArray)
                  Assert.Equal(100.0, f.project.getCrossover.getFreq_de_corte)
+                 Assert.False(f.project.speaker(1).getSolo)
                  ' A second New on the untouched new project asks nothing (a question would be
                  ' closed as Cancel and leave the project as it was).
                  f.proyecto_guardado_boolean = False
@@ -187,6 +189,8 @@ Public Class ProyectoArchivoTests
                  Dim otro = Temporal("desconocido.quaranex")
                  File.WriteAllText(otro, "Direct_999" & vbCrLf & "SECCION" & vbCrLf)
                  Assert.Equal(1, Avisos(Sub() Abre(f, otro)))
+                 File.WriteAllText(otro, "")
+                 Assert.Equal(1, Avisos(Sub() Abre(f, otro)))
                  Assert.Equal(2.5, p.speaker(1).forma.ubicacion.x)
                  Assert.Equal(Config.version & " - " & ruta, f.Text)
              End Sub)
@@ -205,8 +209,10 @@ Public Class ProyectoArchivoTests
                  p.textura.textureFileName = "suelo.png"
                  p.textura.ubicacion.x = 2
                  p.textura.ancho = 30
-                 Dim ruta = Temporal("con_textura.quaranex")
-                 Dim imagen = Temporal("suelo.png")
+                 ' The folder's name holds the file's name too.
+                 Dim ruta = Temporal("con_textura.quaranex.d/con_textura.quaranex")
+                 Directory.CreateDirectory(Path.GetDirectoryName(ruta))
+                 Dim imagen = Temporal("con_textura.quaranex.d/suelo.png")
                  Guarda(f, ruta)
                  Using b As New Bitmap(40, 20)
                      b.Save(imagen, Imaging.ImageFormat.Png)
@@ -214,7 +220,7 @@ Public Class ProyectoArchivoTests
 
                  Nuevo(f)
                  p.textura.id_textura = 0
-                 Abre(f, ruta)
+                 Assert.Equal(0, Avisos(Sub() Abre(f, ruta)))
                  f.contenedorOpenGlInicial.soundfield.Refresh()
                  Assert.True(p.textura.texturaIsCargada)
                  Assert.Equal(2.0, p.textura.ubicacion.x)

@@ -84,6 +84,11 @@ Public Class ReporteTests
                      Assert.Equal(2, datosReporte.numeroDeImagenPrincipal)
                      Assert.Equal("Imagen Tres", r.jComentario.Text)
                      Dim texto = escribeYLee(r)
+                     ' Deleting the last one leaves no picture or comment on show.
+                     r.Button3.PerformClick()
+                     r.Button3.PerformClick()
+                     Assert.Null(r.PictureBox1.Image)
+                     Assert.Equal("", r.jComentario.Text)
                      r.Close()
                      Assert.Contains("(Imagen Uno)", texto)
                      Assert.DoesNotContain("Imagen Dos", texto)

@@ -236,6 +236,11 @@ Public Class Vista3dTests
                      ' 10 m out along the mic's direction from the origin and 5 m up, aiming at it.
                      Assert.Equal(9, camara.getUbicacion.x, 6) : Assert.Equal(12, camara.getUbicacion.y, 6) : Assert.Equal(5, camara.getUbicacion.z, 6)
                      Assert.Equal(3, camara.getObjetivo.x, 6) : Assert.Equal(4, camara.getObjetivo.y, 6)
+                     ' Tilting keeps the camera on its orbit round that target, also from the
+                     ' other side of the origin.
+                     camara.setUbicacionXYZ(-1, 4, 5)
+                     camara.rotar_camara_verticalmente(20)
+                     Assert.Equal(Math.Sqrt(41), Calculador.distancia_3d(camara.getUbicacion, camara.getObjetivo), 6)
                  Finally
                      f.tabControles.SelectedTab = f.Speakers_tab
                      mic.image.setUbicacionXYZ(antes.x, antes.y, antes.z)
