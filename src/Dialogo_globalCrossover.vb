@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Edits the project's global crossover: cutoff frequency, filter type and slope. Speakers set to
-''' "Global" use it. Its three handlers were the orphaned ones of direct.2.vb.
+''' "Global" use it. Its three handlers were the orphaned ones of direct.Inicio.vb.
 ''' </summary>
 Public Class Dialogo_globalCrossover
     Inherits System.Windows.Forms.Form

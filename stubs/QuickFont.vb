@@ -191,5 +191,5 @@ Namespace Global.QuickFont
 End Namespace
 
 Namespace Global.QuickFont.Configuration
-    ' Imported by direct.8.vb; the callers use no type from it.
+    ' Imported by direct.LectorDirect_006.vb; the callers use no type from it.
 End Namespace
