@@ -1,6 +1,6 @@
 ''' <summary>
-''' The rules under every calculation (issue 2): Calculador's rotations and distances, the SPL to
-''' colour scale of the views and the level reduction of the signal type.
+''' The rules under every calculation: Calculador's rotations and distances, the SPL to colour
+''' scale of the views and the level reduction of the signal type.
 ''' </summary>
 Public Class CalculoBaseTests
 

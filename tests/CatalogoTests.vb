@@ -1,5 +1,5 @@
 ''' <summary>
-''' The speaker-model catalogue (issue 3): what the program loads at its start, and the readers
+''' The speaker-model catalogue: what the program loads at its start, and the readers
 ''' that bring model data and bumper meshes into the places the calculation and the view read.
 ''' </summary>
 Public Class CatalogoTests

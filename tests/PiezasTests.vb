@@ -1,6 +1,5 @@
 ''' <summary>
-''' The rules of the parts the first commit calls and did not hold (issue 4): report images, the
-''' floor-point mode, the mic figure, the balloon sphere and the 3D view's text measure.
+''' The rules of smaller parts: report images, the floor-point mode, the mic figure, the balloon sphere and the 3D view's text measure.
 ''' </summary>
 Public Class PiezasTests
 
