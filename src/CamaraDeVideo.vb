@@ -208,7 +208,7 @@ Public Class CamaraDeVideo
             directorUbicacionApunta.x = apunta.x - ubicacion.x
             directorUbicacionApunta.y = apunta.y - ubicacion.y
             directorUbicacionApunta.z = apunta.z - ubicacion.z
-            directorUbicacionApunta = CType(Calculador.normalizaVector(directorUbicacionApunta), punto3d)
+            directorUbicacionApunta = Calculador.normalizaVector(directorUbicacionApunta)
             ubicacion.x = ubicacion.x + (directorUbicacionApunta.x * factorDeMultiplicacionZoom * multiplicadorInversionAvanzar)
             ubicacion.y = ubicacion.y + (directorUbicacionApunta.y * factorDeMultiplicacionZoom * multiplicadorInversionAvanzar)
             apunta.x = apunta.x + (directorUbicacionApunta.x * factorDeMultiplicacionZoom * multiplicadorInversionAvanzar)
@@ -236,7 +236,7 @@ Public Class CamaraDeVideo
         directorUbicacionApunta.x = apunta.x - ubicacion.x
         directorUbicacionApunta.y = apunta.y - ubicacion.y
         directorUbicacionApunta.z = apunta.z - ubicacion.z
-        directorUbicacionApunta = CType(Calculador.rotar_en_z(directorUbicacionApunta, 90), punto3d)
+        directorUbicacionApunta = Calculador.rotar_en_z(directorUbicacionApunta, 90)
         Dim m As Double = Math.Sqrt((directorUbicacionApunta.x * directorUbicacionApunta.x) + (directorUbicacionApunta.y * directorUbicacionApunta.y))
         directorUbicacionApunta.x = directorUbicacionApunta.x / m
         directorUbicacionApunta.y = directorUbicacionApunta.y / m
@@ -668,7 +668,7 @@ Public Class CamaraDeVideo
         directorUbicacionApunta.x = apunta.x - ubicacion.x
         directorUbicacionApunta.y = apunta.y - ubicacion.y
         directorUbicacionApunta.z = apunta.z - ubicacion.z
-        directorUbicacionApunta = CType(Calculador.normalizaVector(directorUbicacionApunta), punto3d)
+        directorUbicacionApunta = Calculador.normalizaVector(directorUbicacionApunta)
 
         Dim distancia As Double = Calculador.distancia_3d(ubicacion, apunta)
 
@@ -708,7 +708,7 @@ Public Class CamaraDeVideo
         directorUbicacionApunta.x = apunta.x - ubicacion.x
         directorUbicacionApunta.y = apunta.y - ubicacion.y
         directorUbicacionApunta.z = apunta.z - ubicacion.z
-        directorUbicacionApunta = CType(Calculador.normalizaVector(directorUbicacionApunta), punto3d)
+        directorUbicacionApunta = Calculador.normalizaVector(directorUbicacionApunta)
 
 
         Dim distancia As Double = Calculador.distancia_3d(ubicacion, apunta)
@@ -757,7 +757,7 @@ Public Class CamaraDeVideo
         anguloCancelacionActual = Calculador.sexagesimal(Math.Atan2(directorUbicacionApunta.y,
                                                                       directorUbicacionApunta.x))
         'primero las roto en z --- una por una
-        directorUbicacionApunta = CType(Calculador.rotar_en_z(directorUbicacionApunta, -anguloCancelacionActual), punto3d)
+        directorUbicacionApunta = Calculador.rotar_en_z(directorUbicacionApunta, -anguloCancelacionActual)
         anguloalapuntar = Calculador.sexagesimal(Math.Atan2(directorUbicacionApunta.z, directorUbicacionApunta.x))
 
         If (Math.Sign(valor) = 1) And (anguloalapuntar >= 90) Then 'yendo hacia arriba
@@ -767,8 +767,8 @@ Public Class CamaraDeVideo
             valor = 0
         End If
 
-        directorUbicacionApunta = CType(Calculador.rotar_en_y(directorUbicacionApunta, valor), punto3d)
-        directorUbicacionApunta = CType(Calculador.rotar_en_z(directorUbicacionApunta, anguloCancelacionActual), punto3d)
+        directorUbicacionApunta = Calculador.rotar_en_y(directorUbicacionApunta, valor)
+        directorUbicacionApunta = Calculador.rotar_en_z(directorUbicacionApunta, anguloCancelacionActual)
         ' The rotated offset is added back to the target, so the camera stays on its orbit.
         ubicacion.x = directorUbicacionApunta.x + apunta.x
         ubicacion.y = directorUbicacionApunta.y + apunta.y
@@ -786,7 +786,7 @@ Public Class CamaraDeVideo
         directorUbicacionApunta.y = ubicacion.y - apunta.y
         directorUbicacionApunta.z = ubicacion.z - apunta.z
 
-        directorUbicacionApunta = CType(Calculador.rotar_en_z(directorUbicacionApunta, -valor), punto3d)
+        directorUbicacionApunta = Calculador.rotar_en_z(directorUbicacionApunta, -valor)
         ubicacion.x = directorUbicacionApunta.x + apunta.x
         ubicacion.y = directorUbicacionApunta.y + apunta.y
         ubicacion.z = directorUbicacionApunta.z + apunta.z

@@ -402,8 +402,8 @@ Public Class Projecto
         pasteSpk.setDelay(copiedSpk.getDelay)
         pasteSpk.set_crossover_On(copiedSpk.getCrossoverIsOn)
         pasteSpk.setUseGlobalCrossover(copiedSpk.isUseGlobalCrossover)
-        Dim spkLocalCrossover As Cross_over = CType(pasteSpk.get_local_crossover, Cross_over)
-        Dim copiedSpkLocalCrossover As Cross_over = CType(copiedSpk.get_local_crossover, Cross_over)
+        Dim spkLocalCrossover As Cross_over = pasteSpk.get_local_crossover
+        Dim copiedSpkLocalCrossover As Cross_over = copiedSpk.get_local_crossover
         spkLocalCrossover.setFreq_de_corte(copiedSpkLocalCrossover.getFreq_de_corte)
         spkLocalCrossover.setOrden(copiedSpkLocalCrossover.getOrden)
         spkLocalCrossover.setType(copiedSpkLocalCrossover.getTipo)
@@ -711,7 +711,7 @@ Public Class Projecto
             speaker(nSpeaker).setModelo(Models.getDefaultModelBy_Marca())
             ' Built only to supply the default crossover values copied just below.
             Dim c As New Cross_over(100, 0, 0)
-            Dim lc As Cross_over = CType(speaker(nSpeaker).get_local_crossover, Cross_over)
+            Dim lc As Cross_over = speaker(nSpeaker).get_local_crossover
             lc.setFreq_de_corte(c.getFreq_de_corte)
             lc.setOrden(c.getOrden)
             lc.setType(c.getTipo)

@@ -343,9 +343,9 @@ Partial Public Class SoundField_Open_Gl
         pApunta.y = 1
         pApunta.z = 2
 
-        pApunta = CType(Calculador.rotar_en_x(pApunta, CDbl(s.forma.getRotacion_x())), punto3d)
-        pApunta = CType(Calculador.rotar_en_y(pApunta, CDbl(s.forma.getRotacion_y())), punto3d)
-        pApunta = CType(Calculador.rotar_en_z(pApunta, CDbl(s.forma.getRotacion_z())), punto3d)
+        pApunta = Calculador.rotar_en_x(pApunta, CDbl(s.forma.getRotacion_x()))
+        pApunta = Calculador.rotar_en_y(pApunta, CDbl(s.forma.getRotacion_y()))
+        pApunta = Calculador.rotar_en_z(pApunta, CDbl(s.forma.getRotacion_z()))
 
 
         pApunta.x = pApunta.x + s.forma.getUbicacionX()
