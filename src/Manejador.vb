@@ -26,7 +26,7 @@ Public Class Manejador
     Public Shared numeroDeUltimaVentana3dOcupada As Integer = 1
     Public Shared Sub recibe_barra_spl(ByVal barra As BarraSpl)
         ' A sixth bar is dropped without any signal to the caller.
-        If numero_de_barras_spl >= 5 Then
+        If numero_de_barras_spl >= numero_MAXIMO_de_barras_spl Then
             Exit Sub
         End If
 
