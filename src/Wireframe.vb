@@ -159,19 +159,18 @@
         Dim y_min As Double
         Dim y_max As Double
 
-        y_min = -5000000
-        y_max = 50000000
+        y_max = -5000000
+        y_min = 50000000
 
-        ' After this scan y_min holds the largest y and y_max the smallest.
         For i = 1 To numero_de_caras
 
             For i2 = 1 To cara(i).numero_de_vertices
 
-                If cara(i).vertice(i2).y > y_min Then
-                    y_min = cara(i).vertice(i2).y
-                End If
-                If cara(i).vertice(i2).y < y_max Then
+                If cara(i).vertice(i2).y > y_max Then
                     y_max = cara(i).vertice(i2).y
+                End If
+                If cara(i).vertice(i2).y < y_min Then
+                    y_min = cara(i).vertice(i2).y
                 End If
             Next
 
@@ -193,18 +192,18 @@
         Dim z_min As Double
         Dim z_max As Double
 
-        z_min = -5000000
-        z_max = 50000000
+        z_max = -5000000
+        z_min = 50000000
 
         For i = 1 To numero_de_caras
 
             For i2 = 1 To cara(i).numero_de_vertices
 
-                If cara(i).vertice(i2).z > z_min Then
-                    z_min = cara(i).vertice(i2).z
-                End If
-                If cara(i).vertice(i2).z < z_max Then
+                If cara(i).vertice(i2).z > z_max Then
                     z_max = cara(i).vertice(i2).z
+                End If
+                If cara(i).vertice(i2).z < z_min Then
+                    z_min = cara(i).vertice(i2).z
                 End If
             Next
 
