@@ -519,9 +519,9 @@ Partial Class SoundField_Open_Gl
     ''' </summary>
     Public Function calculaSPLPonderado(ByVal p As punto3d, ByVal tipoDePonderacion As Integer)
         Dim khz() As Double = {31, 63, 125, 250, 500, 1000, 2000, 4000, 8000}
-        ' Weights are linear power ratios aligned index by index with khz, so both arrays must
-        ' keep nine entries to match the loop bound of 8. For example, 0.0107 is about -19.7 dB at
-        ' 31 Hz.
+        ' Weights are linear amplitude ratios, squared below to weight the band power. They are
+        ' aligned index by index with khz, so both arrays must keep nine entries to match the loop
+        ' bound of 8. For example, 0.0107 is about -39.4 dB at 31 Hz.
         Dim corrAweightingForKhz() As Double = {0.0107, 0.048977, 0.156675, 0.37153, 0.69183, 1, 1.1481, 1.122, 0.881}
         Dim wTotalResultadoLineal As Double
         Dim spl As Double
@@ -536,7 +536,7 @@ Partial Class SoundField_Open_Gl
             ' Any weighting constant other than A leaves the bands unweighted, which is how the Z
             ' option is produced.
             If tipoDePonderacion = Constantes.ANCHO_BANDA_PONDERACION_A Then
-                spl = spl * corrAweightingForKhz(a)
+                spl = spl * corrAweightingForKhz(a) ^ 2
             End If
             wTotalResultadoLineal = wTotalResultadoLineal + spl
 
