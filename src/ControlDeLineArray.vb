@@ -206,10 +206,11 @@ Public Class ControlDeLineArray
         lineArray.numeroDeCajas = dato
         'verificacion del peso
         Dim peso As Double = lineArray.getPesoTotalBumper
-        ' Steps back by exactly one box, which undoes a single spinner step that pushed the weight
-        ' over the model's limit.
+        ' Steps back box by box until the weight is within the model's limit again.
         If peso > lineArray.caja(1).modelo.pesoMaximo_lineArray Then
-            lineArray.numeroDeCajas -= 1
+            Do While lineArray.getPesoTotalBumper > lineArray.caja(1).modelo.pesoMaximo_lineArray And lineArray.numeroDeCajas > 0
+                lineArray.numeroDeCajas -= 1
+            Loop
             MsgBox("Security Alert: Weight")
         End If
 
@@ -480,8 +481,10 @@ Public Class ControlDeLineArray
         'verificacion del peso
         Dim peso As Double = lineArray.getPesoTotalBumper
         If peso > lineArray.caja(1).modelo.pesoMaximo_lineArray Then
-            ' As with boxes, only one sub is taken back when the weight limit is passed.
-            lineArray.numeroDeSubs -= 1
+            ' As with boxes, subs are taken back until the weight is within the limit.
+            Do While lineArray.getPesoTotalBumper > lineArray.caja(1).modelo.pesoMaximo_lineArray And lineArray.numeroDeSubs > 0
+                lineArray.numeroDeSubs -= 1
+            Loop
             MsgBox("Security Alert: Weight")
         End If
 
