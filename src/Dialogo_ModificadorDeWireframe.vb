@@ -210,10 +210,12 @@ Public Class dialogo_ModificadorDeWireframe
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' Scale is required divided by measured. For example, 2.5 measured and 5 required gives 2.
-        ' jEscala only accepts values from 0.01 to 1000.
+        ' Nothing measured leaves the scale as it is. jEscala only accepts values from 0.01 to
+        ' 1000, so a ratio outside that takes the nearer end.
+        If jMeasured.Value = 0 Then Exit Sub
         Dim a As Double = Convert.ToDouble(Decimal.Divide(jRequired.Value, jMeasured.Value))
         ' Setting the value raises jEscala.ValueChanged, so the preview updates at once.
-        jEscala.Value = a
+        jEscala.Value = Math.Min(Math.Max(a, jEscala.Minimum), jEscala.Maximum)
     End Sub
 
     Private Sub NumericUpDown1_ValueChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles jTransparencyRatio.ValueChanged
