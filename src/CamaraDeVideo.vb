@@ -319,13 +319,14 @@ Public Class CamaraDeVideo
         Dim v As OpenTK.Vector2 = New OpenTK.Vector2(p_.X, p_.Y)
         Dim t As OpenTK.Vector3 = CType(Util.ScreenToWorld(v, 1), OpenTK.Vector3)
         Dim p As New punto3d
+        ' t is in GL axes (x, height, -y), so the camera is taken in the same order.
         p.x = t.X - ubicacion.x
-        p.y = t.Y - ubicacion.y
-        p.z = t.Z - ubicacion.z
+        p.y = t.Y - ubicacion.z
+        p.z = t.Z + ubicacion.y
 
         p = DirectCast(Calculador.normalizaVector(p), punto3d)
 
-        ' The step is applied with the axes exchanged: p.x goes to x, minus p.z to y, and p.y to
+        ' The step is mapped back from GL axes: p.x goes to x, minus p.z to y, and p.y to
         ' height. The whole move is skipped when the new height would leave 0 to 100. Example:
         ' ubicacion.z 99.5 with p.y 0.8 would reach 100.3, so nothing moves.
         Dim promedioAltura As Double = ubicacion.z + p.y
@@ -349,8 +350,8 @@ Public Class CamaraDeVideo
         Dim t As OpenTK.Vector3 = CType(Util.ScreenToWorld(v, 1), OpenTK.Vector3)
         Dim p As New punto3d
         p.x = t.X - ubicacion.x
-        p.y = t.Y - ubicacion.y
-        p.z = t.Z - ubicacion.z
+        p.y = t.Y - ubicacion.z
+        p.z = t.Z + ubicacion.y
         p = DirectCast(Calculador.normalizaVector(p), punto3d)
 
         ' Mirror of zoomInAPunto: the same step subtracted, with the same 0 to 100 check on the
