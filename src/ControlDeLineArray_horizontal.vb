@@ -43,10 +43,10 @@ Public Class ControlDeLineArray_horizontal
         Me.jRotacion.Value = -lineArray.rotacionBumper
 
 
-        ' Rows beyond the current box count are hidden, and only rows 1..numeroDeCajas are shown
-        ' and filled.
-        If lineArray.numeroDeCajas < lineArray.numeroMaximoDeCajas Then
-            For i = lineArray.numeroDeCajas + 1 To lineArray.numeroMaximoDeCajas
+        ' Rows beyond the current box count, up to the last of the 40, are hidden, and only rows
+        ' 1..numeroDeCajas are shown and filled.
+        If lineArray.numeroDeCajas < 40 Then
+            For i = lineArray.numeroDeCajas + 1 To 40
                 rotacionCaja(i).Visible = False
                 label(i).Visible = False
             Next
