@@ -451,6 +451,8 @@ Public Class ControlDeLineArray
         lineArray.inclinacionBumper = 0
         lineArray.actualizarPuntos()
         variacionEnSistema()
+        ' The angle lists are refilled from the new model before the boxes' angles are shown.
+        setLineArray(lineArray)
         actualizarControles()
     End Sub
 
