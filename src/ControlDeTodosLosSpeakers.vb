@@ -28,9 +28,10 @@ Public Class ControlDeTodosLosSpeakers
     End Sub
 
     ''' <summary>
-    ''' Needs inicializar first, with at least as many speakers.
+    ''' Needs inicializar first; rows for speakers past those it made are added here.
     ''' </summary>
     Public Sub adaptarseAProject(ByVal project_ As Projecto)
+        project = project_
         Dim i As Integer
         For i = 1 To project.numeroDeSpeakers
             If c_speaker(i) Is Nothing Then añadeFila(i)
