@@ -45,8 +45,7 @@ Public Class ControlDeTodasLasAudiencias
   End Sub
 
   ''' <summary>
-  ''' This reuses the rows that inicializar created, so a project with more planes than that would
-  ''' reach an empty slot.
+  ''' This reuses the rows that inicializar created and adds a row for each plane past them.
   ''' </summary>
   Sub adaptarseAProject(ByVal project_ As Projecto)
     project = project_
