@@ -260,8 +260,7 @@ Partial Class SoundField_Open_Gl
     End Sub
 
     Public Sub setCamY(ByVal valor As Double)
-        ' This writes z, the same field setCamZ writes.
-        punto_ojo.z = valor
+        punto_ojo.y = valor
         Me.Refresh()
     End Sub
 
