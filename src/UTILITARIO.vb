@@ -241,9 +241,10 @@ Partial Public Class UTILITARIO
         Dim factor As Double
         ' Example: 30 in TextBox5 gives Round(6) = 6, so the step is -6 / 6 = -1 and column 36
         ' ends at -36. Math.Round sends halves to even, so 12.5 / 5 = 2.5 becomes 2. Any value
-        ' from -2.5 to 2.5, or an empty box, rounds to 0, and -6 / 0 on a Double gives infinity
-        ' instead of an error.
+        ' from -2.5 to 2.5, or an empty box, rounds to 0 and gives no step, so the pattern is
+        ' left as it is.
         asimud = Math.Round(caja_propiedades / 5) ' por qué no funciona bien seno   
+        If asimud = 0 Then MsgBox("Values from -2.5 to 2.5 give no pattern.") : Exit Sub
         asimud = -6 / asimud
         '*****************************************************
         'calculo la radiacion alante atras por franjas
@@ -259,6 +260,7 @@ Partial Public Class UTILITARIO
         '**** trasera 180 grados hacia atras
         factorDecayBack = Math.Round(garganta_propiedades / 5) ' por qué no funciona bien seno   
         ' Same rounding and zero rule as row 0, but taken from TextBox6 for row 18.
+        If factorDecayBack = 0 Then MsgBox("Values from -2.5 to 2.5 give no pattern.") : Exit Sub
         factor = -6 / factorDecayBack
         For frecuencias = 1 To 31
             For angulosHorizontales = 0 To 36
