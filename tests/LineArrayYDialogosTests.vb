@@ -58,6 +58,32 @@ Public Class LineArrayYDialogosTests
     End Sub
 
     ''' <summary>
+    ''' A box or sub count past the bumper's weight limit warns once and comes back to the most
+    ''' that the bumper holds, also when that is more than one box or sub fewer.
+    ''' </summary>
+    <Fact>
+    Public Sub UnaCuentaPasadaDePesoVuelveALoQueElBumperAguanta()
+        EnUI(Sub()
+                 Dim panel = Controles.c_linearray_inicial
+                 Dim l = panel.lineArray
+                 Dim cajas As Integer = l.numeroDeCajas
+                 Dim maximo As Double = l.caja(1).modelo.pesoMaximo_lineArray
+                 Try
+                     panel.jNumeroDeSubs.Value = 2
+                     Assert.Equal(1, Avisos(Sub() panel.jNumeroDeCajas.Value = l.numeroMaximoDeCajas))
+                     Assert.InRange(CDbl(l.getPesoTotalBumper), maximo - CDbl(l.caja(1).modelo.getPesoKg), maximo)
+                     panel.jNumeroDeSubs.Value = 0
+                     panel.jNumeroDeCajas.Value = l.numeroMaximoDeCajas - 1
+                     Assert.Equal(1, Avisos(Sub() panel.jNumeroDeSubs.Value = 2))
+                     Assert.Equal(0, l.numeroDeSubs)
+                 Finally
+                     panel.jNumeroDeSubs.Value = 0
+                     panel.jNumeroDeCajas.Value = cajas
+                 End Try
+             End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Generate paints each point with the colour of the side view's SPL there; in front of the
     ''' array it is louder than behind it.
     ''' </summary>
@@ -219,11 +245,43 @@ Public Class LineArrayYDialogosTests
                  Assert.Equal(3, dibujo.linea(1).vertice2.x, 9)
                  Assert.Equal(4, dibujo.linea(1).vertice2.y, 9)
                  Assert.Equal(6, dibujo.linea(1).p2.z, 9)
+                 ' Calculate with nothing measured leaves the scale, and a ratio past the scale's
+                 ' range takes its end.
+                 editor.jMeasured.Value = 0
+                 editor.Button3.PerformClick()
+                 Assert.Equal(2D, editor.jEscala.Value)
+                 editor.jMeasured.Value = 0.01D
+                 editor.jRequired.Value = 1000
+                 editor.Button3.PerformClick()
+                 Assert.Equal(editor.jEscala.Maximum, editor.jEscala.Value)
                  editor.Button2.PerformClick()
                  Assert.Equal(1, dibujo.linea(1).vertice2.x, 9)
                  Assert.Equal(3, dibujo.linea(1).vertice2.z, 9)
                  Assert.Equal(2, dibujo.linea(1).p2.y, 9)
                  Reposa()
+             End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The utility's ideal pattern from an empty front value says so and leaves model 1's pattern
+    ''' as it was.
+    ''' </summary>
+    <Fact>
+    Public Sub UnPatronIdealSinPasoDejaElModeloUnoComoEstaba()
+        EnUI(Sub()
+                 Dim u = QUARANEX.My.MyProject.Forms.UTILITARIO
+                 Dim patron = Models.speakerModel(1).patron
+                 Dim copia = CType(patron.Clone(), Double(,,))
+                 Dim texto As String = u.TextBox5.Text
+                 Try
+                     u.TextBox5.Text = ""
+                     Assert.Equal(1, Avisos(Sub() GetType(UTILITARIO).GetMethod("Button8_Click", BindingFlags.NonPublic Or BindingFlags.Instance) _
+                                              .Invoke(u, New Object() {Nothing, EventArgs.Empty})))
+                     Assert.True(copia.Cast(Of Double).SequenceEqual(patron.Cast(Of Double)))
+                 Finally
+                     u.TextBox5.Text = texto
+                     Array.Copy(copia, patron, copia.Length)
+                 End Try
              End Sub)
     End Sub
 End Class

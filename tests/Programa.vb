@@ -72,4 +72,24 @@ Public Module Programa
                  End Sub)
         If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
     End Sub
+
+    ''' <summary>
+    ''' Runs the body and returns how many message boxes it showed (each one is closed).
+    ''' </summary>
+    Public Function Avisos(cuerpo As Action) As Integer
+        Dim n As Integer = 0
+        Dim t As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each v As Form In Application.OpenForms.Cast(Of Form).ToList
+                                   If v.GetType.Name = "MessageBoxForm" Then v.Close() : n += 1
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            cuerpo()
+        Finally
+            t.Stop()
+        End Try
+        Return n
+    End Function
 End Module

@@ -31,24 +31,6 @@ Public Class ProyectoArchivoTests
         Llama(f, "AbreProyectoDirect_FileOk", f.AbreProyectoDirect, New ComponentModel.CancelEventArgs)
     End Sub
 
-    ' Runs the body and returns how many message boxes it showed (each one is closed).
-    Private Shared Function Avisos(cuerpo As Action) As Integer
-        Dim n As Integer = 0
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each v As Form In Application.OpenForms.Cast(Of Form).ToList
-                                   If v.GetType.Name = "MessageBoxForm" Then v.Close() : n += 1
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            cuerpo()
-        Finally
-            t.Stop()
-        End Try
-        Return n
-    End Function
-
     Private Shared Function Temporal(nombre As String) As String
         Dim dir = Path.Combine(Path.GetTempPath(), "quaranex_tests")
         Directory.CreateDirectory(dir)

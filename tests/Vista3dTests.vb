@@ -273,4 +273,62 @@ Public Class Vista3dTests
                  End Try
              End Sub)
     End Sub
+
+    ''' <summary>
+    ''' With zoom toward the pointer, the wheel moves camera and target one step toward what the
+    ''' pointer shows: at the middle of a level view the height stays.
+    ''' </summary>
+    <Fact>
+    Public Sub LaRuedaLlevaLaCamaraHaciaElPuntoSeñalado()
+        EnUI(Sub()
+                 Dim sf = Vista()
+                 Dim camara = sf.camara
+                 Dim objetivo As New punto3d, lugar As New punto3d
+                 objetivo.setPoint3d(camara.getObjetivo)
+                 lugar.setPoint3d(camara.getUbicacion)
+                 Dim zoom As Integer = Config.tipoDeZoom
+                 Try
+                     Config.tipoDeZoom = CamaraDeVideo.TIPO_DE_ZOOM_DIRECCIONAL
+                     camara.setUbicacionXYZ(0, -90, 90)
+                     camara.setObjetivo(0, 0, 90)
+                     sf.Refresh()
+                     GetType(SoundField_Open_Gl).GetMethod("supermousewheel", BindingFlags.NonPublic Or BindingFlags.Instance) _
+                         .Invoke(sf, New Object() {sf, New MouseEventArgs(MouseButtons.None, 0, sf.Width \ 2, sf.Height \ 2, 120)})
+                     Assert.Equal(-89, camara.getUbicacion.y, 2)
+                     Assert.Equal(90, camara.getUbicacion.z, 2)
+                     Assert.Equal(0, camara.getUbicacion.x, 2)
+                 Finally
+                     Config.tipoDeZoom = zoom
+                     camara.setUbicacionXYZ(lugar.x, lugar.y, lugar.z)
+                     camara.setObjetivo(objetivo.x, objetivo.y, objetivo.z)
+                     sf.Refresh()
+                 End Try
+             End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A probe's dB A is the power sum of the nine octave bands, each lowered by the standard A
+    ''' weighting in dB.
+    ''' </summary>
+    <Fact>
+    Public Sub ElNivelPonderadoAPesaCadaBandaConSuPonderacionEnDb()
+        EnUI(Sub()
+                 Dim sf = Vista()
+                 Dim pr = acceso.project
+                 Dim p As New punto3d(10, 0, 1.5)
+                 Dim khz() As Double = {31, 63, 125, 250, 500, 1000, 2000, 4000, 8000}
+                 Dim dbA() As Double = {-39.4, -26.2, -16.1, -8.6, -3.2, 0, 1.2, 1.0, -1.1}
+                 Dim encendido As Boolean = pr.speaker(1).isOn
+                 Try
+                     pr.speaker(1).setOn(True)
+                     Dim suma As Double = 0
+                     For i = 0 To 8
+                         suma += 10 ^ ((pr.calculaSplLentoPara_R_F(p, khz(i), False) + dbA(i)) / 10)
+                     Next
+                     Assert.Equal(10 * Math.Log10(suma), sf.calculaSPLPonderado(p, Constantes.ANCHO_BANDA_PONDERACION_A), 1)
+                 Finally
+                     pr.speaker(1).setOn(encendido)
+                 End Try
+             End Sub)
+    End Sub
 End Class
