@@ -221,7 +221,8 @@ Public Class SideView
         'Ponderacion A:
         ReDim frecuenciaParaGenerarspl(8)
         ' Index j matches f(j) in the Z and A weighting cases; only the A case multiplies these
-        ' factors into the band magnitude.
+        ' factors into the band magnitude. They are amplitude ratios, squared where the band
+        ' holds power, without phase.
         frecuenciaParaGenerarspl(0) = 0.0107
         frecuenciaParaGenerarspl(1) = 0.048977
         frecuenciaParaGenerarspl(2) = (0.156675)
@@ -384,7 +385,7 @@ Public Class SideView
             maximo = Math.Sqrt(imaginario * imaginario + reales * reales)
 
             If ancho_de_banda = ANCHO_BANDA_PONDERACION_A Then
-                maximo = maximo * frecuenciaParaGenerarspl(j) 'Ya esta en dba
+                maximo = maximo * If(conFase, frecuenciaParaGenerarspl(j), frecuenciaParaGenerarspl(j) ^ 2) 'Ya esta en dba
             End If
 
             acumulador_suma_spl += maximo

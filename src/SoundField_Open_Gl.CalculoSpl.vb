@@ -21,7 +21,8 @@ Partial Public Class SoundField_Open_Gl
         Dim f(10) As Double
         Dim ff(10) As Integer
         ' Per-band multipliers used only under A weighting. They are indexed in the same order
-        ' as the nine fixed bands 31 to 8000 set below.
+        ' as the nine fixed bands 31 to 8000 set below. They are amplitude ratios, so they are
+        ' squared where the bands hold power, without phase.
         Dim c(8) As Double
         c(0) = 0.0107
         c(1) = 0.048977
@@ -130,7 +131,7 @@ Partial Public Class SoundField_Open_Gl
 
             coeftotallocal = Math.Sqrt(coeftotali * coeftotali + coeftotalr * coeftotalr)
             If (Me.ancho_de_banda = QUARANEX.Constantes.ANCHO_BANDA_PONDERACION_A) Then
-                coeftotallocal *= c(numero_de_f1)
+                coeftotallocal *= If(Me.fase_activada, c(numero_de_f1), c(numero_de_f1) ^ 2)
             End If
             coeftotal += coeftotallocal
 
