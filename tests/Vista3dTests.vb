@@ -307,27 +307,45 @@ Public Class Vista3dTests
     End Sub
 
     ''' <summary>
-    ''' A probe's dB A is the power sum of the nine octave bands, each lowered by the standard A
-    ''' weighting in dB.
+    ''' dB A weights each octave band's power by the standard A weighting in dB: a probe sums the
+    ''' nine bands, and the field and the side view without phase average them.
     ''' </summary>
     <Fact>
-    Public Sub ElNivelPonderadoAPesaCadaBandaConSuPonderacionEnDb()
+    Public Sub ElDbAPesaLaPotenciaDeCadaBandaConLaPonderacionA()
         EnUI(Sub()
                  Dim sf = Vista()
-                 Dim pr = acceso.project
+                 Dim fase As Boolean = sf.fase_activada, banda As Integer = sf.ancho_de_banda
+                 Dim pr As New Projecto
                  Dim p As New punto3d(10, 0, 1.5)
                  Dim khz() As Double = {31, 63, 125, 250, 500, 1000, 2000, 4000, 8000}
                  Dim dbA() As Double = {-39.4, -26.2, -16.1, -8.6, -3.2, 0, 1.2, 1.0, -1.1}
-                 Dim encendido As Boolean = pr.speaker(1).isOn
                  Try
                      pr.speaker(1).setOn(True)
-                     Dim suma As Double = 0
+                     pr.speaker(1).forma.setUbicacion(0, 0, 2)
+                     pr.speaker(1).actualizar_wireframe()
+                     sf.recibe_projecto(pr)
+                     sf.fase_activada = False
+                     sf.ancho_de_banda = Constantes.ANCHO_BANDA_PONDERACION_A
+                     sf.Calcula_campo_sonoro()
+                     Dim sonda As Double = 0, campo As Double = 0
                      For i = 0 To 8
-                         suma += 10 ^ ((pr.calculaSplLentoPara_R_F(p, khz(i), False) + dbA(i)) / 10)
+                         sonda += 10 ^ ((pr.calculaSplLentoPara_R_F(p, khz(i), False) + dbA(i)) / 10)
+                         pr.speaker(1).calcula_spl_3d_rapido(p, Constantes.get_numero_de_frecuencia_iso(khz(i)), False)
+                         campo += pr.speaker(1).amplitud * 10 ^ (dbA(i) / 10)
                      Next
-                     Assert.Equal(10 * Math.Log10(suma), sf.calculaSPLPonderado(p, Constantes.ANCHO_BANDA_PONDERACION_A), 1)
+                     Assert.Equal(10 * Math.Log10(sonda), sf.calculaSPLPonderado(p, Constantes.ANCHO_BANDA_PONDERACION_A), 1)
+                     Dim spl = GetType(SoundField_Open_Gl).GetMethod("calcula_spl_en", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(sf, New Object() {p, 1000.0})
+                     Assert.Equal(10 * Math.Log10(campo / 9) + Config.reduccionPorSignalType, CDbl(spl), 1)
+                     Dim lateral As Double = 0
+                     Dim en3 As MethodInfo = GetType(SideView).GetMethod("calcula_spl_en3", BindingFlags.NonPublic Or BindingFlags.Instance)
+                     For i = 0 To 8
+                         lateral += 10 ^ ((en3.Invoke(Controles.controlSideView, New Object() {p, khz(i), False, Constantes.ANCHO_BANDA_TERCIO_OCTAVA}) + dbA(i)) / 10)
+                     Next
+                     Assert.Equal(10 * Math.Log10(lateral / 9), CDbl(en3.Invoke(Controles.controlSideView, New Object() {p, 1000.0, False, Constantes.ANCHO_BANDA_PONDERACION_A})), 1)
                  Finally
-                     pr.speaker(1).setOn(encendido)
+                     sf.recibe_projecto(acceso.project)
+                     Speakers.project = acceso.project
+                     sf.fase_activada = fase : sf.ancho_de_banda = banda
                  End Try
              End Sub)
     End Sub
